@@ -1,0 +1,3 @@
+Public Class BlackList
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Dialog1
+    Inherits System.Windows.Forms.Form
+End Class

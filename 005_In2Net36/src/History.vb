@@ -1,0 +1,3 @@
+Public Class History
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class PopUp
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmDetectRSS
+    Inherits System.Windows.Forms.Form
+End Class

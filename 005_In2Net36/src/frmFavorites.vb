@@ -1,0 +1,3 @@
+Public Class frmFavorites
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRSS
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmScrapeImages
+    Inherits System.Windows.Forms.Form
+End Class
