@@ -73,4 +73,31 @@ Public NotInheritable Class UI
     Public Shared Sub Answer(result As DialogResult)
         OnDialog(Sub(f) f.DialogResult = result)
     End Sub
+    ''' <summary>
+    ''' Keeps closing every window of type T that opens (such as the warning that each page
+    ''' not on https shows) until disposed; Count tells how many were closed.
+    ''' </summary>
+    Public Shared Function Dismiss(Of T As Form)() As Dismisser
+        Return New Dismisser(GetType(T))
+    End Function
+
+    Public Class Dismisser
+        Implements IDisposable
+        Public Count As Integer
+        Private ReadOnly timer As New System.Windows.Forms.Timer With {.Interval = 50}
+
+        Friend Sub New(type As Type)
+            AddHandler timer.Tick, Sub()
+                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) type.IsInstanceOfType(x) AndAlso x.Visible).ToList()
+                                           Count += 1
+                                           If f.Modal Then f.DialogResult = DialogResult.Cancel Else f.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            timer.Dispose()
+        End Sub
+    End Class
 End Class
