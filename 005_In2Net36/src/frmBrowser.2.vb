@@ -51,6 +51,7 @@ Partial Public Class frmBrowser
     ''' </summary>
     Private Sub DetectFeeds()
         Try
+            NumFeeds = 0
             Dim e As HtmlElement
             ' Walks every element in the document, not just the link tags in its head.
             For Each e In wb.Document.All

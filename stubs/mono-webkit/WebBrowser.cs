@@ -40,6 +40,7 @@ namespace Mono.WebKit
         Surface surface;
         Document document;
         volatile bool shutDown;
+        bool enabled = true;      // the control's Enabled state as last seen
         readonly object gate = new object();
 
         public WebBrowser()
@@ -58,6 +59,8 @@ namespace Mono.WebKit
             {
                 surface = new Surface(this) { Dock = DockStyle.Fill };
                 host.Controls.Add(surface);
+                enabled = host.Enabled;
+                host.EnabledChanged += (s, e) => enabled = host.Enabled;
             }
             return true;
         }
@@ -123,6 +126,11 @@ namespace Mono.WebKit
 
         public void Reload(ReloadOption option)
         {
+            // Mono's Control.OnEnabledChanged calls Refresh(), which WebBrowser turns into this
+            // reload, so every modal dialog (it disables the other windows) would reload their
+            // pages. .NET reloads only on request: a reload that comes with a change of Enabled
+            // (before EnabledChanged is raised) is not one.
+            if (host != null && host.Enabled != enabled) return;
             if (index >= 0) GoTo(index);
             else Start(new Entry { Url = document.Url }, -1);
         }
