@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports In2Net_3._6.My
 
 Public Class LoginTests
@@ -25,6 +26,50 @@ Public Class LoginTests
                    login.OK.PerformClick()
                    Assert.True(login.Visible)
                    login.UsernameTextBox.Text = "anna"
+                   login.OK.PerformClick()
+                   Assert.True(login.IsDisposed OrElse Not login.Visible)
+               End Sub)
+    End Sub
+
+    ''' <summary>Clicks a link label as the mouse does, through the label's own Click event.</summary>
+    Private Shared Sub ClickLabel(label As Label)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(label, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub ShowPasswordAndRecoverUserLinks_FillOnlyFromTheRightClue()
+        UI.Run(Sub()
+                   Dim login = OpenLogin()
+                   ' Show password: needs the right user name.
+                   login.UsernameTextBox.Text = "bob"
+                   ClickLabel(login.Label2)
+                   Assert.Equal("Enter username", login.Label1.Text)
+                   Assert.Equal("", login.PasswordTextBox.Text)
+                   login.UsernameTextBox.Text = "anna"
+                   ClickLabel(login.Label2)
+                   Assert.Equal("secret", login.PasswordTextBox.Text)
+                   Assert.Equal(ChrW(0), login.PasswordTextBox.PasswordChar)
+
+                   ' Forgot user name: needs the right password.
+                   login.UsernameTextBox.Text = ""
+                   login.PasswordTextBox.Text = "wrong"
+                   ClickLabel(login.Label3)
+                   Assert.Equal("Enter password", login.Label1.Text)
+                   Assert.Equal("", login.UsernameTextBox.Text)
+                   login.PasswordTextBox.Text = "secret"
+                   ClickLabel(login.Label3)
+                   Assert.Equal("anna", login.UsernameTextBox.Text)
+
+                   ' Forgot both: needs the name given at first start.
+                   login.UsernameTextBox.Text = "anna"
+                   login.PasswordTextBox.Text = ""
+                   ClickLabel(login.Label4)
+                   Assert.StartsWith("Enter the name", login.Label1.Text)
+                   Assert.Equal("", login.PasswordTextBox.Text)
+                   login.UsernameTextBox.Text = "Anna B"
+                   ClickLabel(login.Label4)
+                   Assert.Equal("anna", login.UsernameTextBox.Text)
+                   Assert.Equal("secret", login.PasswordTextBox.Text)
                    login.OK.PerformClick()
                    Assert.True(login.IsDisposed OrElse Not login.Visible)
                End Sub)
