@@ -1,5 +1,13 @@
+''' <summary>
+''' Shows the page source that the caller put into TextBox1, read-only, in the user's saved font.
+''' </summary>
 Public Class Form2
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents TextBox1 As New TextBox
-    Friend WithEvents MenuStrip1 As New MenuStrip
+
+    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Font = My.Settings.Font
+    End Sub
+
+    Private Sub CloseToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CloseToolStripMenuItem.Click
+        Me.Close()
+    End Sub
 End Class

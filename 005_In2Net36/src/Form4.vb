@@ -1,3 +1,9 @@
+''' <summary>
+''' Opens the project's bug-report page in its own browser and applies the user's saved font.
+''' </summary>
 Public Class Form4
-    Inherits System.Windows.Forms.Form
+
+    Private Sub Form4_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Font = My.Settings.Font
+    End Sub
 End Class
