@@ -1,3 +1,33 @@
+''' <summary>
+''' Lists My.Settings.PopUp, the domains whose pages may open pop-up windows: Form1 and Form7 add
+''' the domain of the active tab's page, and frmPrivateBrowser lets a page open a new window when
+''' its domain contains an entry. Add puts the text typed in the box on the list and Remove takes
+''' the selected entry off.
+''' </summary>
 Public Class PopUp
-    Inherits System.Windows.Forms.Form
+
+    Private Sub PopUp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ListBox1.Items.Clear()
+        For Each entry As String In My.Settings.PopUp
+            ListBox1.Items.Add(entry)
+        Next
+    End Sub
+
+    Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
+        ' Entries are matched as parts of an address, so an empty entry would match every page;
+        ' blank text is not added, nor an entry that is listed already.
+        Dim entry As String = TextBox1.Text.Trim()
+        If entry = "" OrElse My.Settings.PopUp.Contains(entry) Then Return
+        My.Settings.PopUp.Add(entry)
+        ListBox1.Items.Add(entry)
+        TextBox1.Clear()
+    End Sub
+
+    Private Sub btnRemove_Click(sender As Object, e As EventArgs) Handles btnRemove.Click
+        ' The list holds the setting's entries in the same order.
+        Dim index As Integer = ListBox1.SelectedIndex
+        If index < 0 Then Return
+        My.Settings.PopUp.RemoveAt(index)
+        ListBox1.Items.RemoveAt(index)
+    End Sub
 End Class
