@@ -6,9 +6,18 @@
 ''' </summary>
 Public Class PopUp
 
+    ''' <summary>
+    ''' The setting this window lists; BlackList shows My.Settings.BlackList in the same window.
+    ''' </summary>
+    Protected Overridable ReadOnly Property Entries() As Specialized.StringCollection
+        Get
+            Return My.Settings.PopUp
+        End Get
+    End Property
+
     Private Sub PopUp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ListBox1.Items.Clear()
-        For Each entry As String In My.Settings.PopUp
+        For Each entry As String In Entries
             ListBox1.Items.Add(entry)
         Next
     End Sub
@@ -17,8 +26,8 @@ Public Class PopUp
         ' Entries are matched as parts of an address, so an empty entry would match every page;
         ' blank text is not added, nor an entry that is listed already.
         Dim entry As String = TextBox1.Text.Trim()
-        If entry = "" OrElse My.Settings.PopUp.Contains(entry) Then Return
-        My.Settings.PopUp.Add(entry)
+        If entry = "" OrElse Entries.Contains(entry) Then Return
+        Entries.Add(entry)
         ListBox1.Items.Add(entry)
         TextBox1.Clear()
     End Sub
@@ -27,7 +36,7 @@ Public Class PopUp
         ' The list holds the setting's entries in the same order.
         Dim index As Integer = ListBox1.SelectedIndex
         If index < 0 Then Return
-        My.Settings.PopUp.RemoveAt(index)
+        Entries.RemoveAt(index)
         ListBox1.Items.RemoveAt(index)
     End Sub
 End Class
