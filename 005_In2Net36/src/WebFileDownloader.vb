@@ -12,7 +12,11 @@ Public Class WebFileDownloader
     Public Event FileDownloadComplete()
     Public Event FileDownloadFailed(ByVal ex As Exception)
 
-    Public Function DownloadFileWithProgress(ByVal URL As String, ByVal Location As String) As Boolean
+    ''' <summary>
+    ''' Raises FileDownloadComplete only after the file is written; an error of its handlers is the
+    ''' caller's, not a failed download.
+    ''' </summary>
+    Public Sub DownloadFileWithProgress(ByVal URL As String, ByVal Location As String)
         Try
             Using response As WebResponse = WebRequest.Create(URL).GetResponse()
                 RaiseEvent FileDownloadSizeObtained(response.ContentLength)
@@ -28,13 +32,12 @@ Public Class WebFileDownloader
                     End While
                 End Using
             End Using
-            RaiseEvent FileDownloadComplete()
-            Return True
         Catch ex As Exception
             RaiseEvent FileDownloadFailed(ex)
-            Return False
+            Return
         End Try
-    End Function
+        RaiseEvent FileDownloadComplete()
+    End Sub
 
     ''' <summary>
     ''' Gives a size in bytes as a readable text, e.g. 1536 as "1.50 KB".

@@ -149,10 +149,19 @@ namespace Mono.WebKit
         HtmlAttribute Find(string name) =>
             N.Attributes.FirstOrDefault(a => string.Equals(a.Name, name, StringComparison.OrdinalIgnoreCase));
 
+        /// <summary>
+        /// The attribute's value; a relative src or href comes resolved against the page's address,
+        /// as Internet Explorer's getAttribute gives them.
+        /// </summary>
         public string GetAttribute(string name)
         {
             var a = name == null ? null : Find(name);
-            return a == null ? "" : HtmlEntity.DeEntitize(a.Value ?? "");
+            var value = a == null ? "" : HtmlEntity.DeEntitize(a.Value ?? "");
+            if (value != "" && (string.Equals(name, "src", StringComparison.OrdinalIgnoreCase) || string.Equals(name, "href", StringComparison.OrdinalIgnoreCase))
+                && Uri.TryCreate(Doc.Url, UriKind.Absolute, out var page) && (page.Scheme.StartsWith("http") || page.IsFile)
+                && Uri.TryCreate(page, value, out var resolved))
+                return resolved.AbsoluteUri;
+            return value;
         }
 
         public bool HasAttribute(string name) => name != null && Find(name) != null;
