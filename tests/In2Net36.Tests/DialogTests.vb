@@ -309,7 +309,7 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub AboutAndReportBug_ShowTheVersionAndTheBugReportPage()
+    Public Sub AboutReportBugAndSupport_ShowTheVersionAndTheirPages()
         Run(Sub()
                    Dim about = "", address As Uri = Nothing
                    OnWindow(Of Form3)(Sub(f)
@@ -327,6 +327,14 @@ Public Class DialogTests
                                       End Sub)
                    Within(10000, Sub() Menus().ReportBugToolStripMenuItem1.PerformClick())
                    Assert.Equal("http://www.app-support.example/bugreport", address?.ToString())
+
+                   OnWindow(Of Form10)(Sub(f)
+                                           UI.WaitFor(Function() f.WebBrowser1.Url IsNot Nothing AndAlso f.WebBrowser1.Url.Host <> "", 5000)
+                                           address = f.WebBrowser1.Url
+                                           f.Close()
+                                       End Sub)
+                   Within(10000, Sub() Menus().OnlineSupportToolStripMenuItem.PerformClick())
+                   Assert.Equal("http://www.app-support.example/support", address?.ToString())
                End Sub)
     End Sub
 
