@@ -58,7 +58,7 @@ Public Class BrowserClassesTests
             Dim page = web.Add("/dir/page.html", "<html><body><a href=""../target.html"">link</a><img src=""../art/pic.png""></body></html>")
             UI.Run(Sub()
                        Dim dismiss = UI.Dismiss(Of warning)()
-                       Dim main = MainWindow(page)
+                       Dim main = ListEditorTests.ShowMain()
                        Dim tab As New frmBrowser()
                        tab.wb.Navigate(page)
                        Assert.True(UI.WaitFor(Function() tab.wb.Document IsNot Nothing AndAlso tab.wb.Url.AbsoluteUri = page))
@@ -96,7 +96,7 @@ Public Class BrowserClassesTests
             Dim page = web.Add("/dir/page.html", "<html><body><a href=""/target.html"">link</a></body></html>")
             UI.Run(Sub()
                        Dim dismiss = UI.Dismiss(Of warning)()
-                       Dim window = PrivateWindow()
+                       Dim window = PrivateWindowTests.OpenWindow()
                        Dim owner As New frmPrivateBrowser()
                        owner.WebBrowser1.Navigate(page)
                        Assert.True(UI.WaitFor(Function() owner.WebBrowser1.Document IsNot Nothing AndAlso owner.WebBrowser1.Url.AbsoluteUri = page))
@@ -153,27 +153,6 @@ Public Class BrowserClassesTests
                End Sub)
         Assert.True(UI.WaitFor(Function() IO.File.Exists(log) AndAlso IO.File.ReadAllLines(log).Contains("calc.exe")))
     End Sub
-
-    ''' <summary>The main window, shown without its first-start dialogs.</summary>
-    Private Shared Function MainWindow(start As String) As Form1
-        MySettings.Default.form5 = False
-        MySettings.Default.shwname = False
-        MySettings.Default.user1enable = False
-        MySettings.Default.load = start
-        Dim main = MyProject.Forms.Form1
-        If Not main.Visible Then main.Show()
-        Return main
-    End Function
-
-    ''' <summary>Form7 shown as AppPrivateManager.MainForm (it shows Form1 when it closes).</summary>
-    Private Shared Function PrivateWindow() As Form7
-        MySettings.Default.form5 = False
-        MySettings.Default.shwname = False
-        MySettings.Default.user1enable = False
-        Dim window = AppPrivateManager.MainForm
-        If Not window.Visible Then window.Show()
-        Return window
-    End Function
 
     Private Shared Function PngBytes(width As Integer, height As Integer) As Byte()
         Using image As New Bitmap(width, height), stream As New MemoryStream()

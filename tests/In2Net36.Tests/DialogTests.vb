@@ -28,23 +28,6 @@ Public Class DialogTests
         Return tabMenus
     End Function
 
-    ''' <summary>
-    ''' Opens url in a new tab of the main window, as the program builds its tabs; the main window
-    ''' is shown first if needed, without the first-start questions.
-    ''' </summary>
-    Private Shared Function OpenTab(url As String) As frmBrowser
-        If Not MyProject.Forms.Form1.Visible Then
-            Dim s = MySettings.Default
-            s.form5 = False : s.shwname = False : s.user1enable = False : s.aero = True : s.tabsave = False
-            s.load = "about:blank"
-            MyProject.Forms.Form1.Show()
-        End If
-        Dim b As New frmBrowser()
-        AppManager.AddTab(b, url)
-        Assert.True(UI.WaitFor(Function() b.ComboBox1.Text = url), "the tab did not load " & url)
-        Return b
-    End Function
-
     ''' <summary>Hands the next window of type T that shows to handler.</summary>
     Private Shared Sub OnWindow(Of T As Form)(handler As Action(Of T), Optional match As Func(Of T, Boolean) = Nothing)
         Dim timer As New Timer With {.Interval = 50}
@@ -221,7 +204,7 @@ Public Class DialogTests
     Public Sub ElementProperties_ListTagAttributesAndTextOfTheElement()
         Run(Sub()
                    Using web As New WebServer()
-                       Dim b = OpenTab(web.Add("/props.html", "<html><body id=""page"" title=""The page"">Some text</body></html>"))
+                       Dim b = ListEditorTests.OpenTab(web.Add("/props.html", "<html><body id=""page"" title=""The page"">Some text</body></html>"))
                        ' The element under the mouse, which the tab keeps in oElement (the body, as the
                        ' stand-in engine paints nothing).
                        b.ElementProprToolStripMenuItem.PerformClick()
@@ -243,7 +226,7 @@ Public Class DialogTests
         Run(Sub()
                    Using web As New WebServer()
                        Dim url = web.Add("/secure.html", "<html><body>secure</body></html>")
-                       Dim b = OpenTab(url)
+                       Dim b = ListEditorTests.OpenTab(url)
                        Dim address As String = Nothing
                        OnWindow(Of frmSecInfo)(Sub(f)
                                                    address = f.Address.Text
@@ -259,7 +242,7 @@ Public Class DialogTests
     Public Sub PageSource_ShowsTheSourceOfThePage()
         Run(Sub()
                    Using web As New WebServer()
-                       Dim b = OpenTab(web.Add("/source.html", "<html><body><p>source-marker</p></body></html>"))
+                       Dim b = ListEditorTests.OpenTab(web.Add("/source.html", "<html><body><p>source-marker</p></body></html>"))
                        b.PageSourceToolStripMenuItem.PerformClick()
                        Dim source = MyProject.Forms.Form2
                        Try

@@ -12,7 +12,7 @@ Imports In2Net_3._6.My
 Public Class ListEditorTests
 
     ''' <summary>Shows the main window as the program starts it, on a start page needing no network.</summary>
-    Private Shared Function ShowMain() As Form1
+    Friend Shared Function ShowMain() As Form1
         Dim main = MyProject.Forms.Form1
         If Not main.Visible Then
             MySettings.Default.form5 = False
@@ -28,7 +28,7 @@ Public Class ListEditorTests
     End Function
 
     ''' <summary>Opens url in a new tab of the main window and waits until the tab has handled the page.</summary>
-    Private Shared Function OpenTab(url As String) As frmBrowser
+    Friend Shared Function OpenTab(url As String) As frmBrowser
         ShowMain()
         Dim tab As New frmBrowser()
         Dim loaded = 0

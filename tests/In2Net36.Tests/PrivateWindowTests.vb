@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports In2Net_3._6.My
 
 ''' <summary>
@@ -69,7 +68,7 @@ Public Class PrivateWindowTests
                        Dim window = OpenWindow()
                        Dim tab = CType(window.TabControl1.SelectedTab.Controls(0), WebBrowser)
                        window.ComboBox1.Text = page
-                       PressEnter(window)
+                       MainWindowTests.PressEnter(window)
                        Assert.True(UI.WaitFor(Function() window.ComboBox1.Text = "      " & page))
                        Assert.Equal(page, tab.Url.AbsoluteUri)
                        Assert.Equal(Color.DarkRed, window.ComboBox1.ForeColor)
@@ -137,7 +136,7 @@ Public Class PrivateWindowTests
     End Sub
 
     ''' <summary>A new Form7 shown as AppPrivateManager.MainForm (closing it shows Form1).</summary>
-    Private Shared Function OpenWindow() As Form7
+    Friend Shared Function OpenWindow() As Form7
         MySettings.Default.form5 = False
         MySettings.Default.shwname = False
         MySettings.Default.user1enable = False
@@ -146,9 +145,4 @@ Public Class PrivateWindowTests
         window.Show()
         Return window
     End Function
-
-    ''' <summary>Enter pressed in the window; its KeyPreview hands it to the form's KeyDown.</summary>
-    Private Shared Sub PressEnter(window As Form)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(window, {New KeyEventArgs(Keys.Enter)})
-    End Sub
 End Class
