@@ -28,21 +28,9 @@ Public Class DialogTests
         Return tabMenus
     End Function
 
-    ''' <summary>Hands the next window of type T that shows to handler.</summary>
-    Private Shared Sub OnWindow(Of T As Form)(handler As Action(Of T), Optional match As Func(Of T, Boolean) = Nothing)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (match Is Nothing OrElse match(x)))
-                                   If f Is Nothing Then Return
-                                   timer.Dispose()
-                                   handler(f)
-                               End Sub
-        timer.Start()
-    End Sub
-
     ''' <summary>Answers OK to the next message box of the program (titled "In2Net 4").</summary>
     Private Shared Sub OnMessage(seen As Action)
-        OnWindow(Of Form)(Sub(f)
+        UI.OnDialog(Of Form)(Sub(f)
                               seen()
                               f.DialogResult = DialogResult.OK
                           End Sub, Function(f) f.Modal AndAlso f.Text = "In2Net 4" AndAlso f.GetType().Assembly IsNot GetType(Form1).Assembly)
@@ -50,7 +38,7 @@ Public Class DialogTests
 
     ''' <summary>Types path into the next file dialog and presses its Open or Save button.</summary>
     Private Shared Sub OnFileDialog(path As String)
-        OnWindow(Of Form)(Sub(f)
+        UI.OnDialog(Of Form)(Sub(f)
                               f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = path
                               f.Controls.OfType(Of Button)().First(Function(c) c.Text = "Save" OrElse c.Text = "Open").PerformClick()
                           End Sub, Function(f) f.Modal AndAlso f.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm")
@@ -83,7 +71,7 @@ Public Class DialogTests
                    Dim s = MySettings.Default
                    s.name = "" : s.shwname = True
                    Dim refused = False, openAfterRefusal = False, shwnameAfterRefusal = False
-                   OnWindow(Of Form9)(Sub(f)
+                   UI.OnDialog(Of Form9)(Sub(f)
                                           f.TextBox1.Text = "   "
                                           OnMessage(Sub() refused = True)
                                           f.OK.PerformClick()
@@ -107,7 +95,7 @@ Public Class DialogTests
                    Dim s = MySettings.Default
                    s.aero = False : s.form5 = True : s.aero2first = False
                    Dim notice = False, glassAtOpen = False
-                   OnWindow(Of Form5)(Sub(f)
+                   UI.OnDialog(Of Form5)(Sub(f)
                                           notice = f.Label4.Visible
                                           glassAtOpen = f.RadioButton1.Checked
                                           f.RadioButton2.Checked = True
@@ -133,7 +121,7 @@ Public Class DialogTests
                    Dim log = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "windows-standins.log")
                    Dim logged = Function() If(File.Exists(log), File.ReadAllText(log), "")
                    Dim counting = ""
-                   OnWindow(Of Form15)(Sub(f)
+                   UI.OnDialog(Of Form15)(Sub(f)
                                            f.RadioButton2.Checked = True
                                            f.NumericUpDown1.Value = 1
                                            f.Start.PerformClick()
@@ -143,7 +131,7 @@ Public Class DialogTests
                    Assert.Equal("Restarting in 00:00:01", counting)
                    Assert.True(UI.WaitFor(Function() logged().Contains("shutdown.exe -r" & vbLf)), logged())
 
-                   OnWindow(Of Form15)(Sub(f)
+                   UI.OnDialog(Of Form15)(Sub(f)
                                            f.RadioButton1.Checked = True
                                            f.NumericUpDown1.Value = 1
                                            f.Start.PerformClick()
@@ -228,7 +216,7 @@ Public Class DialogTests
                        Dim url = web.Add("/secure.html", "<html><body>secure</body></html>")
                        Dim b = ListEditorTests.OpenTab(url)
                        Dim address As String = Nothing
-                       OnWindow(Of frmSecInfo)(Sub(f)
+                       UI.OnDialog(Of frmSecInfo)(Sub(f)
                                                    address = f.Address.Text
                                                    f.OK.PerformClick()
                                                End Sub)
@@ -272,7 +260,7 @@ Public Class DialogTests
                    Dim sound = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".wav")
                    WriteSilence(sound)
                    Dim playing = "", stopped = "", refused = False
-                   OnWindow(Of Form14)(Sub(f)
+                   UI.OnDialog(Of Form14)(Sub(f)
                                            f.TextBox1.Text = sound
                                            f.Play.PerformClick()
                                            playing = f.Label2.Text
@@ -295,7 +283,7 @@ Public Class DialogTests
     Public Sub AboutReportBugAndSupport_ShowTheVersionAndTheirPages()
         Run(Sub()
                    Dim about = "", address As Uri = Nothing
-                   OnWindow(Of Form3)(Sub(f)
+                   UI.OnDialog(Of Form3)(Sub(f)
                                           about = f.Label1.Text & " " & f.Label2.Text
                                           f.OK.PerformClick()
                                       End Sub)
@@ -303,7 +291,7 @@ Public Class DialogTests
                    Dim name = GetType(Form1).Assembly.GetName()
                    Assert.Equal(name.Name & " Version " & name.Version.ToString(), about)
 
-                   OnWindow(Of Form4)(Sub(f)
+                   UI.OnDialog(Of Form4)(Sub(f)
                                           UI.WaitFor(Function() f.WebBrowser1.Url IsNot Nothing AndAlso f.WebBrowser1.Url.Host <> "", 5000)
                                           address = f.WebBrowser1.Url
                                           f.Close()
@@ -311,7 +299,7 @@ Public Class DialogTests
                    Within(10000, Sub() Menus().ReportBugToolStripMenuItem1.PerformClick())
                    Assert.Equal("http://www.app-support.example/bugreport", address?.ToString())
 
-                   OnWindow(Of Form10)(Sub(f)
+                   UI.OnDialog(Of Form10)(Sub(f)
                                            UI.WaitFor(Function() f.WebBrowser1.Url IsNot Nothing AndAlso f.WebBrowser1.Url.Host <> "", 5000)
                                            address = f.WebBrowser1.Url
                                            f.Close()
@@ -328,10 +316,10 @@ Public Class DialogTests
                    s.user1enable = False : s.form5 = True : s.shwname = True : s.aero = True : s.name = ""
                    s.tabsave = False : s.load = "about:blank"
                    Dim asked As New List(Of String)
-                   OnWindow(Of Form5)(Sub(look)
+                   UI.OnDialog(Of Form5)(Sub(look)
                                           asked.Add("look")
                                           look.RadioButton2.Checked = True
-                                          OnWindow(Of Form9)(Sub(name)
+                                          UI.OnDialog(Of Form9)(Sub(name)
                                                                  asked.Add("name")
                                                                  name.TextBox1.Text = "Anna"
                                                                  name.OK.PerformClick()

@@ -58,9 +58,14 @@ Public NotInheritable Class UI
     ''' to handler, which answers it as a user would.
     ''' </summary>
     Public Shared Sub OnDialog(handler As Action(Of Form))
+        OnDialog(Of Form)(handler, Function(f) f.Modal)
+    End Sub
+
+    ''' <summary>Hands the next window of type T that shows (and that match accepts) to handler.</summary>
+    Public Shared Sub OnDialog(Of T As Form)(handler As Action(Of T), Optional match As Func(Of T, Boolean) = Nothing)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                   Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso (match Is Nothing OrElse match(f)))
                                    If dialog Is Nothing Then Return
                                    timer.Stop()
                                    timer.Dispose()
