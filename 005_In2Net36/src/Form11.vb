@@ -160,8 +160,8 @@ Partial Public Class Form11
         End If
     End Sub
     Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Me.TextBox2.Text = frmBrowser.ComboBox1.Text
-        Me.TextBox5.Text = frmBrowser.ComboBox1.Text
+        Me.TextBox2.Text = CType(Form1.QRibbon1.ActiveTabPage.Controls(0), WebBrowser).Url.ToString
+        Me.TextBox5.Text = CType(Form1.QRibbon1.ActiveTabPage.Controls(0), WebBrowser).Url.ToString
     End Sub
     Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Me.TextBox2.Text = "http://www.yahoo.com/"

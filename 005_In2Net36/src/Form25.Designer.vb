@@ -36,7 +36,7 @@ Partial Class Form25
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(340, 44)
         Me.Label1.TabIndex = 0
-        Me.Label1.Text = "An update of In2Net can be downloaded. Do you want to download it now?"
+        Me.Label1.Text = "Do you want to download the latest version of In2Net now? The download tells whether it can be had."
         '
         'Download
         '

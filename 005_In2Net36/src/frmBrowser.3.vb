@@ -299,7 +299,7 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
     End Sub
 
     Private Sub GoHomeToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoHomeToolStripMenuItem.Click
-        wb.GoHome()
+        wb.Navigate(My.Settings.Options2text2)
     End Sub
 
     Private Sub StopLoadThisPageToolStripMenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopLoadThisPageToolStripMenuItem1.Click
@@ -690,6 +690,16 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
         PictureBox2.Image = My.Resources.LockOpen.ToBitmap()
         PictureBox2.Image = My.Resources.LockOpen.ToBitmap()
 
+    End Sub
+
+    Private Sub wb_NewWindow(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles wb.NewWindow
+        ' A pop-up opens only when this page's domain contains an entry of the allowed list;
+        ' otherwise it is cancelled and Form1 shows its pop-up notice.
+        e.Cancel = True
+        For Each Lst In My.Settings.PopUp
+            If wb.Document.Domain.Contains(Lst) Then e.Cancel = False
+        Next
+        Form1.MenuStrip1.Visible = e.Cancel
     End Sub
 
 End Class

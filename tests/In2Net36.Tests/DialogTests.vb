@@ -173,6 +173,7 @@ Public Class DialogTests
                    Menus().CheckUpdatesToolStripMenuItem1.PerformClick()
                    Dim offer = MyProject.Forms.Form25
                    Assert.True(offer.Visible)
+                   Assert.DoesNotContain("update of In2Net can be downloaded", offer.Label1.Text)
                    offer.CloseButton.PerformClick()
                    Assert.False(offer.Visible)
                    Assert.False(Application.OpenForms.OfType(Of frmDLMain)().Any())

@@ -154,16 +154,44 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub PopUpNotice_AllowThisSiteStoresDomainAndHides()
+    Public Sub PopUps_BlockedWithTheNotice_AllowThisSiteStoresDomain_ThenOpen()
         UI.Run(Sub()
                    Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
-                       ' An https address shows no warning dialog, after which Mono would drop the document.
-                       Dim main = StartMainWindow(web.Url("/p").Replace("http:", "https:"))
+                       Dim main = StartMainWindow(web.Add("/p", "<html><body>p</body></html>"))
                        MySettings.Default.PopUp.Clear()
-                       main.MenuStrip1.Visible = True
+                       Assert.True(PopUpCancelled(main))
+                       Assert.True(main.MenuStrip1.Visible)
                        main.AlwaisAllowPuPupsForThisSiteToolStripMenuItem.PerformClick()
                        Assert.Equal({"127.0.0.1"}, MySettings.Default.PopUp.Cast(Of String)())
                        Assert.False(main.MenuStrip1.Visible)
+                       Assert.False(PopUpCancelled(main))
+                       Assert.False(main.MenuStrip1.Visible)
+                       CloseMainWindow()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>Raises NewWindow on the active tab's browser, as the engine does for a pop-up; True when it was cancelled.</summary>
+    Private Shared Function PopUpCancelled(main As Form1) As Boolean
+        Dim e As New System.ComponentModel.CancelEventArgs()
+        GetType(WebBrowser).GetMethod("OnNewWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.QRibbon1.ActiveTabPage.Controls(0), {e})
+        Return e.Cancel
+    End Function
+
+    <Fact>
+    Public Sub DefaultSize_TheTabFitsTheWindow()
+        UI.Run(Sub()
+                   Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
+                       Dim s = MySettings.Default
+                       s.size = CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Size)).ConvertFromInvariantString(CStr(s.Properties("size").DefaultValue)), Size)
+                       Dim main = StartMainWindow(web.Add("/p", "<html><body>p</body></html>"))
+                       Dim bar = main.QRibbon1.ActiveTabPage.Controls(1)
+                       Assert.True(bar.Right <= main.QRibbon1.ActiveTabPage.ClientSize.Width, "the tab's bar is cut off")
+                       ' A strip may reach past the bar (the menu strip is designed so): its buttons must be where a click lands.
+                       For Each c As Control In bar.Controls
+                           Dim reach = If(TypeOf c Is ToolStrip, CType(c, ToolStrip).Items.Cast(Of ToolStripItem)().Max(Function(i) i.Bounds.Left + i.Width \ 2), c.Width)
+                           Assert.True(c.Left + reach <= bar.ClientSize.Width, c.Name & " lies outside the window")
+                       Next
                        CloseMainWindow()
                    End Using
                End Sub)

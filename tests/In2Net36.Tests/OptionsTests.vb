@@ -89,6 +89,22 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub UseCurrentPage_FillsBothBoxesWithTheActiveTabsAddress()
+        UI.Run(Sub()
+                   Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
+                       Dim page = web.Add("/p", "<html><body>p</body></html>")
+                       MainWindowTests.StartMainWindow(page)
+                       Dim options = OpenOptions()
+                       options.Button4.PerformClick()
+                       Assert.Equal({page, page}, {options.TextBox2.Text, options.TextBox5.Text})
+                       Press(Function(q) q.No)
+                       options.Button2.PerformClick()
+                       MainWindowTests.CloseMainWindow()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ClosingWithChanges_Form12YesSaves_NoDiscards_CancelKeepsTheWindow()
         unclosed = 0
         UI.Run(Sub()

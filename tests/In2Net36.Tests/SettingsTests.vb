@@ -20,4 +20,23 @@ Public Class SettingsTests
                    s.Save()
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Application.Exit (the tab menu's Exit) ends the program without Form1's FormClosed, so the
+    ''' settings are kept by the Shutdown that the application raises once its main loop has ended.
+    ''' </summary>
+    <Fact>
+    Public Sub EndOfTheProgram_KeepsTheSettings()
+        UI.Run(Sub()
+                   Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
+                       Dim main = MainWindowTests.StartMainWindow(web.Add("/p", "<html><body>p</body></html>"))
+                       main.tsMnuAddBookmarks.PerformClick()
+                       Dim bookmark = MainWindowTests.Address(main)
+                       GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnShutdown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MyProject.Application, Nothing)
+                       MySettings.Default.Reload()
+                       Assert.Contains(bookmark, MySettings.Default.Bookmarks_Menu.Cast(Of String)())
+                       MainWindowTests.CloseMainWindow()
+                   End Using
+               End Sub)
+    End Sub
 End Class

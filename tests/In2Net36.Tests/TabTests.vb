@@ -90,7 +90,25 @@ Public Class TabTests
     End Sub
 
     <Fact>
-    Public Sub BackForwardRefreshStop()
+    Public Sub AfterTheWarning_TheTabKeepsItsPage_RightToLeftAndBackWork()
+        UI.Run(Sub()
+                   Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
+                       Dim a = web.Add("/a", Page("a"))
+                       Dim main = StartMainWindow(a)
+                       Go(main, web.Add("/b", Page("b")))
+                       Assert.Equal(2, dismiss.Count)
+                       Dim wb = CType(main.QRibbon1.ActiveTabPage.Controls(0), WebBrowser)
+                       TabItem(main, "RightToLeftToolStripMenuItem").PerformClick()
+                       Assert.Equal("rtl", wb.Document.GetElementsByTagName("html")(0).GetAttribute("dir"))
+                       CType(TabControl(main, "GoBack"), Button).PerformClick()
+                       Assert.True(UI.WaitFor(Function() Address(main) = a), "back")
+                       CloseMainWindow()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackForwardRefreshStopHome()
         UI.Run(Sub()
                    Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
                        Dim a = web.Add("/a", Page("a")), b = web.Add("/b", Page("b")), c = web.Add("/c", Page("c"))
@@ -110,6 +128,10 @@ Public Class TabTests
                        CType(TabControl(main, "Stopbrws"), Button).PerformClick()
                        UI.Pump(1000)
                        Assert.Equal(b, Address(main))
+
+                       MySettings.Default.Options2text2 = c
+                       TabItem(main, "GoHomeToolStripMenuItem").PerformClick()
+                       Assert.True(UI.WaitFor(Function() Address(main) = c), "Go Home opens the home page of Options")
                        CloseMainWindow()
                    End Using
                End Sub)
@@ -146,8 +168,7 @@ Public Class TabTests
     Public Sub PageSource_CopiesTheDocumentIntoForm2()
         UI.Run(Sub()
                    Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
-                       ' https: Mono drops the document when a modal dialog (the warning) opens.
-                       Dim main = StartMainWindow(Secure(web, "/a"))
+                       Dim main = StartMainWindow(web.Add("/a", Page("a")))
                        Dim text = CType(main.QRibbon1.ActiveTabPage.Controls(0), WebBrowser).DocumentText
                        Assert.Contains("<body", text)
                        TabItem(main, "PageSourceToolStripMenuItem").PerformClick()
