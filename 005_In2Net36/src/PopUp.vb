@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Lists My.Settings.PopUp, the domains whose pages may open pop-up windows: Form1 and Form7 add
-''' the domain of the active tab's page, and frmPrivateBrowser lets a page open a new window when
-''' its domain contains an entry. Add puts the text typed in the box on the list and Remove takes
-''' the selected entry off.
+''' the domain of the active tab's page, and the tabs (frmBrowser, frmPrivateBrowser) let a page
+''' open a new window when its domain contains an entry. Add puts the text typed in the box on the
+''' list and Remove takes the selected entry off.
 ''' </summary>
 Public Class PopUp
 
