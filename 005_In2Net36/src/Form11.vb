@@ -16,7 +16,8 @@ Partial Public Class Form11
         End If
         If RadioButton2.Checked = True Then
             My.Settings.user1enable = True
-            My.Settings.password = Me.Pass.Text
+            ' Pass shows the stored hash until it is edited, and only an edited password is hashed.
+            If Me.Pass.Text <> My.Settings.password Then My.Settings.password = LoginForm1.HashPassword(Me.Pass.Text)
             My.Settings.username = Me.User.Text
         End If
         My.Settings.Options2text2 = Me.TextBox2.Text
@@ -54,7 +55,7 @@ Partial Public Class Form11
         End If
         If RadioButton2.Checked = True Then
             My.Settings.user1enable = True
-            My.Settings.password = Me.Pass.Text
+            If Me.Pass.Text <> My.Settings.password Then My.Settings.password = LoginForm1.HashPassword(Me.Pass.Text)
             My.Settings.username = Me.User.Text
         End If
         My.Settings.Options2text2 = Me.TextBox2.Text

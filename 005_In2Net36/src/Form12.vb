@@ -14,7 +14,7 @@ Public Class Form12
         End If
         If Form11.RadioButton2.Checked = True Then
             My.Settings.user1enable = True
-            My.Settings.password = Form11.Pass.Text
+            If Form11.Pass.Text <> My.Settings.password Then My.Settings.password = LoginForm1.HashPassword(Form11.Pass.Text)
             My.Settings.username = Form11.User.Text
         End If
         My.Settings.Options2text2 = Form11.TextBox2.Text

@@ -5,7 +5,7 @@ Public Class LoginTests
 
     Private Shared Function OpenLogin() As LoginForm1
         MySettings.Default.username = "anna"
-        MySettings.Default.password = "secret"
+        MySettings.Default.password = LoginForm1.HashPassword("secret")
         MySettings.Default.name = "Anna B"
         Dim login As New LoginForm1()
         login.Show()
@@ -28,6 +28,16 @@ Public Class LoginTests
                    login.UsernameTextBox.Text = "anna"
                    login.OK.PerformClick()
                    Assert.True(login.IsDisposed OrElse Not login.Visible)
+
+                   ' A password an earlier version kept in clear still opens, and is then kept hashed.
+                   login = OpenLogin()
+                   MySettings.Default.password = "secret"
+                   login.UsernameTextBox.Text = "anna"
+                   login.PasswordTextBox.Text = "secret"
+                   login.OK.PerformClick()
+                   Assert.True(login.IsDisposed OrElse Not login.Visible)
+                   Assert.NotEqual("secret", MySettings.Default.password)
+                   Assert.True(LoginForm1.IsPassword("secret"))
                End Sub)
     End Sub
 
@@ -40,15 +50,15 @@ Public Class LoginTests
     Public Sub ShowPasswordAndRecoverUserLinks_FillOnlyFromTheRightClue()
         UI.Run(Sub()
                    Dim login = OpenLogin()
-                   ' Show password: needs the right user name.
+                   ' Forgot password: needs the right user name, and shows no password.
                    login.UsernameTextBox.Text = "bob"
                    ClickLabel(login.Label2)
                    Assert.Equal("Enter username", login.Label1.Text)
                    Assert.Equal("", login.PasswordTextBox.Text)
                    login.UsernameTextBox.Text = "anna"
                    ClickLabel(login.Label2)
-                   Assert.Equal("secret", login.PasswordTextBox.Text)
-                   Assert.Equal(ChrW(0), login.PasswordTextBox.PasswordChar)
+                   Assert.Equal("", login.PasswordTextBox.Text)
+                   Assert.StartsWith("The password can't be shown", login.Label1.Text)
 
                    ' Forgot user name: needs the right password.
                    login.UsernameTextBox.Text = ""
@@ -60,7 +70,7 @@ Public Class LoginTests
                    ClickLabel(login.Label3)
                    Assert.Equal("anna", login.UsernameTextBox.Text)
 
-                   ' Forgot both: needs the name given at first start.
+                   ' Forgot both: the name given at first start gives back the user name only.
                    login.UsernameTextBox.Text = "anna"
                    login.PasswordTextBox.Text = ""
                    ClickLabel(login.Label4)
@@ -69,7 +79,8 @@ Public Class LoginTests
                    login.UsernameTextBox.Text = "Anna B"
                    ClickLabel(login.Label4)
                    Assert.Equal("anna", login.UsernameTextBox.Text)
-                   Assert.Equal("secret", login.PasswordTextBox.Text)
+                   Assert.Equal("", login.PasswordTextBox.Text)
+                   login.PasswordTextBox.Text = "secret"
                    login.OK.PerformClick()
                    Assert.True(login.IsDisposed OrElse Not login.Visible)
                End Sub)

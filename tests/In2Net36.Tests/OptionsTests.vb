@@ -60,11 +60,18 @@ Public Class OptionsTests
                        Assert.False(.tabsave)
                        Assert.True(.user1enable)
                        Assert.Equal("anna", .username)
-                       Assert.Equal("pw1", .password)
+                       Assert.NotEqual("pw1", .password)
                    End With
+                   Assert.True(LoginForm1.IsPassword("pw1"), "the password is kept hashed")
                    Assert.False(options.Button3.Enabled)
                    Assert.True(options.Label8.Visible)
                    Assert.True(options.Visible)
+                   options.Close()
+                   options = MyProject.Forms.Form11
+                   options.Show()
+                   options.TextBox5.Text = "http://again.test/"
+                   options.Button3.PerformClick()
+                   Assert.True(LoginForm1.IsPassword("pw1"), "an unchanged password is not hashed again")
 
                    ' Ok with the placeholder password: saved, but the window stays with the
                    ' password marked (Form12 asks first, since a change is pending).
@@ -82,7 +89,7 @@ Public Class OptionsTests
                    Press(Function(q) q.No)
                    options.Button1.PerformClick()
                    Assert.Equal("http://second.test/", MySettings.Default.load)
-                   Assert.Equal("pw2", MySettings.Default.password)
+                   Assert.True(LoginForm1.IsPassword("pw2"))
                    Assert.False(options.Visible)
                    Assert.Equal(0, unclosed)
                End Sub)
