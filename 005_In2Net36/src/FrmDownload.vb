@@ -5,7 +5,7 @@ Public Class FrmDownload
     Dim whereToSave As String
 
     Public Delegate Sub DownloadCompleteSafe(ByVal cancelled As Boolean)
-    Public Delegate Sub ChangeTextsSafe(ByVal length As Long, ByVal position As Integer, ByVal percent As Integer, ByVal speed As Double)
+    Public Delegate Sub ChangeTextsSafe(ByVal length As Long, ByVal position As Long, ByVal percent As Integer, ByVal speed As Double)
 
     Public Sub DownloadComplete(ByVal cancelled As Boolean)
         Try
@@ -30,9 +30,9 @@ Public Class FrmDownload
         End Try
     End Sub
 
-    Public Sub ChangeTexts(ByVal length As Long, ByVal position As Integer, ByVal percent As Integer, ByVal speed As Double)
+    Public Sub ChangeTexts(ByVal length As Long, ByVal position As Long, ByVal percent As Integer, ByVal speed As Double)
         lblsize.Text = "Size : " & Math.Round(length / 1024, 2) & " KB"
-        ProgressBar1.Text = ProgressBar1.Value & "%"
+        ProgressBar1.Text = percent & "%"
 
         If speed = -1 Then
             lblspd.Text = "Speed : calculating..."
@@ -45,7 +45,7 @@ Public Class FrmDownload
     End Sub
 
     Private Sub FrmDownload_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If BackgroundWorker1.IsBusy Then
+        If BackgroundWorker1.IsBusy AndAlso Not BackgroundWorker1.CancellationPending Then
             If MsgBox("If you close this window the download doesn't continue. Close the window itself?", MsgBoxStyle.YesNo, "In2Net 4") = MsgBoxResult.No Then
                 e.Cancel = True
             End If
@@ -58,12 +58,13 @@ Public Class FrmDownload
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
+        Dim response As HttpWebResponse = Nothing
+        Dim fileStream As FileStream = Nothing
         Try
-            btn_download.Enabled = False
+            Me.Invoke(New MethodInvoker(Sub() btn_download.Enabled = False))
 
             'create the web request
             Dim request As HttpWebRequest
-            Dim response As HttpWebResponse
             Try
                 request = DirectCast(HttpWebRequest.Create(txtfilename.Text), HttpWebRequest)
                 response = DirectCast(request.GetResponse(), HttpWebResponse)
@@ -79,13 +80,13 @@ Public Class FrmDownload
             Me.Invoke(cst, len, 0, 0, 0)
 
             'create the file
-            Dim fileStream As New FileStream(whereToSave, FileMode.Create)
+            fileStream = New FileStream(whereToSave, FileMode.Create)
 
             'save the file to disk
             Dim st As New Stopwatch()
             Dim speed As Double = -1
             Dim blocks As Integer = 0
-            Dim total As Integer = 0
+            Dim total As Long = 0
             Dim aumento As Short
             Dim dim2 As Integer
             Dim buffer2() As Byte
@@ -97,7 +98,7 @@ Public Class FrmDownload
                 buffer2 = New Byte(4095) {}
                 dim2 = response.GetResponseStream().Read(buffer2, 0, 4096)
                 total += dim2
-                aumento = (total / len) * 100
+                If len > 0 Then aumento = (total / len) * 100
 
                 Me.Invoke(cst, len, total, aumento, speed)
 
@@ -127,7 +128,13 @@ Public Class FrmDownload
                 Me.Invoke(ds, False)
             End If
         Catch ex As Exception
+            If response IsNot Nothing Then response.Close()
+            If fileStream IsNot Nothing Then
+                fileStream.Close()
+                File.Delete(whereToSave)
+            End If
             MessageBox.Show("An error occurred while downloading file.", "In2Net 4")
+            Me.Invoke(New DownloadCompleteSafe(AddressOf DownloadComplete), True)
         End Try
 
     End Sub
@@ -135,8 +142,7 @@ Public Class FrmDownload
     Private Sub brws_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles brws.Click
         SaveFileDialog1.FileName = txtfilename.Text.Split("/")(txtfilename.Text.Split("/").Length - 1)
         lblname.Text = "Name : " & txtfilename.Text.Split("/")(txtfilename.Text.Split("/").Length - 1)
-        SaveFileDialog1.ShowDialog()
-        loc.Text = SaveFileDialog1.FileName
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then loc.Text = SaveFileDialog1.FileName
         MsgBox("If you change the file name don't forget the extension", MsgBoxStyle.Information, "In2Net 4")
     End Sub
 

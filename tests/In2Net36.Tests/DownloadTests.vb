@@ -102,6 +102,15 @@ Public Class DownloadTests
                        Assert.Equal("Size : 97.66 KB", downloads.lblsize.Text)
                        Assert.True(downloads.btn_download.Enabled)
                        Assert.False(downloads.btn_cancel.Enabled)
+
+                       ' A server that gives no size: the file is saved all the same.
+                       web.Unsized.Add("/files/unsized.bin")
+                       downloads.txtfilename.Text = web.Add("/files/unsized.bin", body, "application/octet-stream")
+                       target = Path.Combine(NewFolder(), "unsized.bin")
+                       ChooseTarget(downloads, target)
+                       downloads.btn_download.PerformClick()
+                       Assert.True(UI.WaitFor(Function() downloads.brws.Enabled AndAlso Not downloads.BackgroundWorker1.IsBusy))
+                       Assert.Equal(body, File.ReadAllBytes(target))
                                    End Sub)
                    End Using
                End Sub)
@@ -136,6 +145,21 @@ Public Class DownloadTests
                    Assert.True(downloads.btn_download.Enabled)
                    Assert.True(downloads.brws.Enabled)
                    Assert.False(downloads.btn_cancel.Enabled)
+
+                   ' A failure after the answer (here no place to save chosen) is reported the same way.
+                   Using web As New WebServer()
+                       downloads.txtfilename.Text = web.Add("/file.zip", New Byte(99) {}, "application/zip")
+                       downloads.loc.Text = ""
+                       Using answers As New Answers(New Dictionary(Of String, Action(Of Form)) From {{"In2Net 4", Reply(DialogResult.No)}})
+                           downloads.btn_download.PerformClick()
+                           Assert.True(UI.WaitFor(Function() Not downloads.BackgroundWorker1.IsBusy))
+                           Assert.Equal({"In2Net 4", "In2Net 4"}, answers.Seen)
+                       End Using
+                   End Using
+                   Assert.True(downloads.Visible)
+                   Assert.True(downloads.txtfilename.Enabled)
+                   Assert.True(downloads.btn_download.Enabled)
+                   Assert.True(downloads.brws.Enabled)
                                End Sub)
                End Sub)
     End Sub
@@ -150,10 +174,11 @@ Public Class DownloadTests
                        ChooseTarget(downloads, target)
                        downloads.btn_download.PerformClick()
                        Assert.True(UI.WaitFor(Function() downloads.ProgressBar1.Value > 0))
-                       Using answers As New Answers(New Dictionary(Of String, Action(Of Form)) From {{"In2Net 4", Reply(DialogResult.Yes)}})
+                       ' The window closes without asking whether to stop the download.
+                       Using answers As New Answers(New Dictionary(Of String, Action(Of Form)))
                            downloads.btn_cancel.PerformClick()
                            Assert.True(UI.WaitFor(Function() downloads.IsDisposed))
-                           Assert.Equal({"In2Net 4"}, answers.Seen)
+                           Assert.Empty(answers.Seen)
                        End Using
                        Assert.False(File.Exists(target))
                                    End Sub)

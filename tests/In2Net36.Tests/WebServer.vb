@@ -11,6 +11,8 @@ Public Class WebServer
     Private ReadOnly listener As New HttpListener()
     Private ReadOnly pages As New Dictionary(Of String, KeyValuePair(Of String, Byte()))
     Public ReadOnly Port As Integer
+    ''' <summary>Paths answered without a Content-Length (chunked).</summary>
+    Public ReadOnly Unsized As New HashSet(Of String)
 
     Public Sub New()
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
@@ -53,7 +55,7 @@ Public Class WebServer
         Try
             If found Then
                 context.Response.ContentType = page.Key
-                context.Response.ContentLength64 = page.Value.Length
+                If Unsized.Contains(context.Request.Url.AbsolutePath) Then context.Response.SendChunked = True Else context.Response.ContentLength64 = page.Value.Length
                 context.Response.OutputStream.Write(page.Value, 0, page.Value.Length)
             Else
                 context.Response.StatusCode = 404
