@@ -171,9 +171,6 @@ Partial Public Class Form1
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
 
-        ' Items.Add receives the whole History collection, which becomes a single item. The loop
-        ' below then adds each history string as its own entry.
-        FormNewBrowser.ComboBox1.Items.Add(My.Settings.History)
         CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).Navigate(My.Settings.load)
         CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).ScriptErrorsSuppressed = True
         For Each item As String In My.Settings.History
@@ -351,7 +348,7 @@ Partial Public Class Form1
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
 
-        FormNewBrowser.ComboBox1.Items.Add(My.Settings.History)
+        FormNewBrowser.ComboBox1.Items.AddRange(My.Settings.History.Cast(Of Object)().ToArray())
 
         CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).ScriptErrorsSuppressed = True
     End Sub
@@ -380,7 +377,7 @@ Partial Public Class Form1
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
 
-        FormNewBrowser.ComboBox1.Items.Add(My.Settings.History)
+        FormNewBrowser.ComboBox1.Items.AddRange(My.Settings.History.Cast(Of Object)().ToArray())
         CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).Navigate(url)
 
         CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).ScriptErrorsSuppressed = True
@@ -426,7 +423,7 @@ Partial Public Class Form1
 
                 QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
 
-                FormNewBrowser.ComboBox1.Items.Add(My.Settings.History)
+                FormNewBrowser.ComboBox1.Items.AddRange(My.Settings.History.Cast(Of Object)().ToArray())
                 CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).Navigate("http://www.google.com/")
 
                 CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).ScriptErrorsSuppressed = True
@@ -466,7 +463,7 @@ Partial Public Class Form1
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
 
-        FormNewBrowser.ComboBox1.Items.Add(My.Settings.History)
+        FormNewBrowser.ComboBox1.Items.AddRange(My.Settings.History.Cast(Of Object)().ToArray())
         CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).Navigate("http://www.google.com/")
 
         CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).ScriptErrorsSuppressed = True
@@ -497,7 +494,7 @@ Partial Public Class Form1
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
 
-        FormNewBrowser.ComboBox1.Items.Add(My.Settings.History)
+        FormNewBrowser.ComboBox1.Items.AddRange(My.Settings.History.Cast(Of Object)().ToArray())
         FormNewBrowser.wb.ScriptErrorsSuppressed = True
     End Sub
 

@@ -205,7 +205,7 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
         End If
         ' Any other selection is recorded in the saved history and the list, except in private
         ' mode.
-        If Not in2private Then
+        If Not in2private AndAlso ComboBox1.Text <> "Clear All History" Then
             My.Settings.History.Add(ComboBox1.Text)
             ComboBox1.Items.Add(ComboBox1.Text)
         End If
@@ -257,10 +257,10 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
         Form1.QRibbon1.ActiveTabPage.Controls.Add(tb.wb)
         Form1.QRibbon1.ActiveTabPage.Controls.Add(tb.Panel1)
 
-        tb.ComboBox1.Items.Add(My.Settings.History)
+        tb.ComboBox1.Items.AddRange(My.Settings.History.Cast(Of Object)().ToArray())
 
 
-        wb.ScriptErrorsSuppressed = True
+        tb.wb.ScriptErrorsSuppressed = True
     End Sub
 
     Private Sub ReToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReToolStripMenuItem.Click
