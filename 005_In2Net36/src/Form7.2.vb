@@ -35,23 +35,24 @@ Partial Public Class Form7
     End Sub
 
     ''' <summary>
-    ''' Each search handler inserts the address box text into the engine's query string unchanged
-    ''' and loads the result in the current tab, so a query such as "cats" becomes q=cats.
+    ''' Each search handler inserts the address box text, URL-encoded, into the engine's query string
+    ''' and loads the result in the current tab, so a query such as "cats & dogs" becomes
+    ''' q=cats%20%26%20dogs.
     ''' </summary>
     Private Sub GoogleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoogleToolStripMenuItem.Click
-        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.google.com/search?hl=en&q=" & ComboBox1.Text & "&btnG=Google+Search&meta=in2net36")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.google.com/search?hl=en&q=" & Uri.EscapeDataString(ComboBox1.Text) & "&btnG=Google+Search&meta=in2net36")
     End Sub
 
     Private Sub YahooToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YahooToolStripMenuItem.Click
-        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://search.yahoo.com/search?p=" & ComboBox1.Text & "&ei=UTF-8&fr=in2net36")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://search.yahoo.com/search?p=" & Uri.EscapeDataString(ComboBox1.Text) & "&ei=UTF-8&fr=in2net36")
     End Sub
 
     Private Sub BingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BingToolStripMenuItem.Click
-        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.bing.com/search?q=" & ComboBox1.Text & "&go=&form=QBLH&filt=all=in2net36")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.bing.com/search?q=" & Uri.EscapeDataString(ComboBox1.Text) & "&go=&form=QBLH&filt=all=in2net36")
     End Sub
 
     Private Sub YoutubeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YoutubeToolStripMenuItem.Click
-        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.youtube.com/results?search_query=" & ComboBox1.Text & "&search_type=&aq=f=in2net36")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.youtube.com/results?search_query=" & Uri.EscapeDataString(ComboBox1.Text) & "&search_type=&aq=f=in2net36")
     End Sub
 
     ''' <summary>
@@ -111,16 +112,16 @@ Partial Public Class Form7
     End Sub
 
     Private Sub WikipediaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WikipediaToolStripMenuItem.Click
-        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://en.wikipedia.org/w/index.php?title=Special:Search&redirs=0&search=" & ComboBox1.Text & "&fulltext=Search&ns0=1=in2net36")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://en.wikipedia.org/w/index.php?title=Special:Search&redirs=0&search=" & Uri.EscapeDataString(ComboBox1.Text) & "&fulltext=Search&ns0=1=in2net36")
     End Sub
 
     Private Sub AskcomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AskcomToolStripMenuItem.Click
-        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.ask.com/web?qsrc=2417&o=312&l=in2net36=dir&q=" & ComboBox1.Text)
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.ask.com/web?qsrc=2417&o=312&l=in2net36=dir&q=" & Uri.EscapeDataString(ComboBox1.Text))
     End Sub
 
     Private Sub EbayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EbayToolStripMenuItem.Click
         ' The eBay query repeats the address box text in both _nkw and _odkw.
-        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://shop.ebay.com/i.html?_nkw=" & ComboBox1.Text & "&_sacat=0&_trksid=p3286.m270.l1313&_odkw=" & ComboBox1.Text & "&_osacat=0=in2net36")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://shop.ebay.com/i.html?_nkw=" & Uri.EscapeDataString(ComboBox1.Text) & "&_sacat=0&_trksid=p3286.m270.l1313&_odkw=" & Uri.EscapeDataString(ComboBox1.Text) & "&_osacat=0=in2net36")
     End Sub
 
     Private Sub tsMnuRemove_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles tsMnuRemove.Click

@@ -399,21 +399,21 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
     End Sub
 
     Private Sub GoogleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoogleToolStripMenuItem.Click
-        ' Each search handler puts the address-box text into the engine's query string just as
-        ' typed and loads the result in this tab.
-        wb.Navigate("http://www.google.com/search?hl=en&q=" & ComboBox1.Text & "&btnG=Google+Search&meta=in2net40")
+        ' Each search handler puts the address-box text, URL-encoded, into the engine's query
+        ' string and loads the result in this tab.
+        wb.Navigate("http://www.google.com/search?hl=en&q=" & Uri.EscapeDataString(ComboBox1.Text) & "&btnG=Google+Search&meta=in2net40")
     End Sub
 
     Private Sub YahooToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YahooToolStripMenuItem.Click
-        wb.Navigate("http://search.yahoo.com/search?p=" & ComboBox1.Text & "&ei=UTF-8&fr=in2net40")
+        wb.Navigate("http://search.yahoo.com/search?p=" & Uri.EscapeDataString(ComboBox1.Text) & "&ei=UTF-8&fr=in2net40")
     End Sub
 
     Private Sub BingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BingToolStripMenuItem.Click
-        wb.Navigate("http://www.bing.com/search?q=" & ComboBox1.Text & "&go=&form=QBLH&filt=all=in2net40")
+        wb.Navigate("http://www.bing.com/search?q=" & Uri.EscapeDataString(ComboBox1.Text) & "&go=&form=QBLH&filt=all=in2net40")
     End Sub
 
     Private Sub YoutubeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YoutubeToolStripMenuItem.Click
-        wb.Navigate("http://www.youtube.com/results?search_query=" & ComboBox1.Text & "&search_type=&aq=f=in2net40")
+        wb.Navigate("http://www.youtube.com/results?search_query=" & Uri.EscapeDataString(ComboBox1.Text) & "&search_type=&aq=f=in2net40")
     End Sub
 
     Private Sub ViewRSSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewRSSToolStripMenuItem.Click
@@ -444,15 +444,15 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
     End Sub
 
     Private Sub WikipediaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WikipediaToolStripMenuItem.Click
-        wb.Navigate("http://en.wikipedia.org/w/index.php?title=Special:Search&redirs=0&search=" & ComboBox1.Text & "&fulltext=Search&ns0=1=in2net40")
+        wb.Navigate("http://en.wikipedia.org/w/index.php?title=Special:Search&redirs=0&search=" & Uri.EscapeDataString(ComboBox1.Text) & "&fulltext=Search&ns0=1=in2net40")
     End Sub
 
     Private Sub AskcomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AskcomToolStripMenuItem.Click
-        wb.Navigate("http://www.ask.com/web?qsrc=2417&o=312&l=in2net40=dir&q=" & ComboBox1.Text)
+        wb.Navigate("http://www.ask.com/web?qsrc=2417&o=312&l=in2net40=dir&q=" & Uri.EscapeDataString(ComboBox1.Text))
     End Sub
 
     Private Sub EbayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EbayToolStripMenuItem.Click
-        wb.Navigate("http://shop.ebay.com/i.html?_nkw=" & ComboBox1.Text & "&_sacat=0&_trksid=p3286.m270.l1313&_odkw=" & ComboBox1.Text & "&_osacat=0=in2net40")
+        wb.Navigate("http://shop.ebay.com/i.html?_nkw=" & Uri.EscapeDataString(ComboBox1.Text) & "&_sacat=0&_trksid=p3286.m270.l1313&_odkw=" & Uri.EscapeDataString(ComboBox1.Text) & "&_osacat=0=in2net40")
     End Sub
 
     Private Sub CalculatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculatorToolStripMenuItem.Click

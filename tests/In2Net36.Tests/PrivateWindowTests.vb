@@ -77,6 +77,17 @@ Public Class PrivateWindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Search_LooksForTheAddressBoxText()
+        UI.Run(Sub()
+                   Dim window = OpenWindow()
+                   Dim tab = CType(window.TabControl1.SelectedTab.Controls(0), WebBrowser)
+                   window.ComboBox1.Text = "cats & dogs+"
+                   window.GoogleToolStripMenuItem.PerformClick()
+                   Assert.True(UI.WaitFor(Function() tab.Url IsNot Nothing AndAlso tab.Url.AbsoluteUri.StartsWith("http://www.google.com/search?hl=en&q=cats%20%26%20dogs%2B&")))
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' Every question is answered No: under Mono a modal window disables the others, and a
     ''' disabled or re-enabled WebBrowser reloads its page, which asks again.

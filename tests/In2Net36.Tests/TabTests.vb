@@ -47,15 +47,15 @@ Public Class TabTests
         UI.Run(Sub()
                    Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
                        Dim main = StartMainWindow(web.Add("/a", Page("a")))
-                       For Each engine In {"GoogleToolStripMenuItem http://www.google.com/search?hl=en&q=kittens&",
-                                           "YahooToolStripMenuItem http://search.yahoo.com/search?p=kittens&",
-                                           "BingToolStripMenuItem http://www.bing.com/search?q=kittens&",
-                                           "YoutubeToolStripMenuItem http://www.youtube.com/results?search_query=kittens&",
-                                           "WikipediaToolStripMenuItem http://en.wikipedia.org/w/index.php?title=Special:Search&redirs=0&search=kittens&",
-                                           "AskcomToolStripMenuItem http://www.ask.com/web?qsrc=2417&o=312&l=in2net40=dir&q=kittens",
-                                           "EbayToolStripMenuItem http://shop.ebay.com/i.html?_nkw=kittens&"}
+                       For Each engine In {"GoogleToolStripMenuItem http://www.google.com/search?hl=en&q=cats%20%26%20dogs%2B&",
+                                           "YahooToolStripMenuItem http://search.yahoo.com/search?p=cats%20%26%20dogs%2B&",
+                                           "BingToolStripMenuItem http://www.bing.com/search?q=cats%20%26%20dogs%2B&",
+                                           "YoutubeToolStripMenuItem http://www.youtube.com/results?search_query=cats%20%26%20dogs%2B&",
+                                           "WikipediaToolStripMenuItem http://en.wikipedia.org/w/index.php?title=Special:Search&redirs=0&search=cats%20%26%20dogs%2B&",
+                                           "AskcomToolStripMenuItem http://www.ask.com/web?qsrc=2417&o=312&l=in2net40=dir&q=cats%20%26%20dogs%2B",
+                                           "EbayToolStripMenuItem http://shop.ebay.com/i.html?_nkw=cats%20%26%20dogs%2B&"}
                            Dim item = engine.Split(" "c)(0), query = engine.Split(" "c)(1)
-                           Combo(main).Text = "kittens"
+                           Combo(main).Text = "cats & dogs+"
                            TabItem(main, item).PerformClick()
                            Assert.True(UI.WaitFor(Function() Address(main).StartsWith(query)), item & " opened " & Address(main))
                        Next
