@@ -22,7 +22,7 @@ Partial Public Class frmBrowser
             ' At this point oElement still holds the element from the previous move or press,
             ' because it is updated only afterwards. A right-click while that element is an INPUT
             ' keeps the built-in menu, so a text box can still offer cut and paste.
-            If (e.MouseButtonsPressed = MouseButtons.Right) And oElement.TagName = "INPUT" Then
+            If (e.MouseButtonsPressed = MouseButtons.Right) AndAlso oElement.TagName = "INPUT" Then
                 wb.IsWebBrowserContextMenuEnabled = True
             Else
                 ' Any other button, or any other element, turns the built-in menu off for this
@@ -31,8 +31,8 @@ Partial Public Class frmBrowser
             End If
 
         End If
-        ' The event's mouse position is passed as-is to find the element at that point.
-        oElement = oDoc.GetElementFromPoint(New Point(e.MousePosition.X, e.MousePosition.Y))
+        ' The mouse position in the document's client area finds the element at that point.
+        oElement = oDoc.GetElementFromPoint(New Point(e.ClientMousePosition.X, e.ClientMousePosition.Y))
     End Sub
     ''' <summary>
     ''' Keeps oElement current as the pointer moves, so the next press can test its tag.
@@ -41,7 +41,7 @@ Partial Public Class frmBrowser
         ' If the lookup raises an error, the assignment is skipped and oElement keeps its previous
         ' value.
         On Error Resume Next
-        oElement = oDoc.GetElementFromPoint(New Point(e.MousePosition.X, e.MousePosition.Y))
+        oElement = oDoc.GetElementFromPoint(New Point(e.ClientMousePosition.X, e.ClientMousePosition.Y))
         If My.Settings.ShowTags Then
         End If
     End Sub

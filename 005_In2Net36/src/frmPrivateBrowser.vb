@@ -27,7 +27,7 @@ Partial Public Class frmPrivateBrowser
     ''' </summary>
     Private Sub oDoc_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.HtmlElementEventArgs) Handles oDoc.MouseDown
         If My.Settings.UseInternalMenu Then
-            If e.MouseButtonsPressed = MouseButtons.Right And oElement.TagName = "INPUT" Then
+            If e.MouseButtonsPressed = MouseButtons.Right AndAlso oElement.TagName = "INPUT" Then
                 WebBrowser1.IsWebBrowserContextMenuEnabled = True
             Else
                 WebBrowser1.IsWebBrowserContextMenuEnabled = False
@@ -35,7 +35,7 @@ Partial Public Class frmPrivateBrowser
         End If
         ' Re-reads the element under the pointer, so the context menu opened by this click sees
         ' the element that was clicked.
-        Dim DownPoint As New Point(e.MousePosition.X, e.MousePosition.Y)
+        Dim DownPoint As New Point(e.ClientMousePosition.X, e.ClientMousePosition.Y)
         oElement = oDoc.GetElementFromPoint(DownPoint)
     End Sub
     
@@ -47,7 +47,7 @@ Partial Public Class frmPrivateBrowser
         ' Errors are skipped line by line, so a failure while writing the tag label still lets
         ' oElement be updated.
         On Error Resume Next
-        Dim Mpoint As New Point(e.MousePosition.X, e.MousePosition.Y)
+        Dim Mpoint As New Point(e.ClientMousePosition.X, e.ClientMousePosition.Y)
         ' The label shows the tag of the element found on the previous move, for example "<IMG>",
         ' one event behind the pointer.
         If My.Settings.ShowTags Then

@@ -164,6 +164,27 @@ Public Class TabTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A press on the page, with the built-in menu setting on and no element kept from before (as
+    ''' when the last lookup found none), turns the built-in menu off and keeps the element pressed.
+    ''' </summary>
+    <Fact>
+    Public Sub PressOnThePage_TurnsTheBuiltInMenuOff_AndKeepsTheElementPressed()
+        UI.Run(Sub()
+                   Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
+                       Dim tab = ListEditorTests.OpenTab(web.Add("/a", Page("a")))
+                       MySettings.Default.UseInternalMenu = True
+                       tab.wb.IsWebBrowserContextMenuEnabled = True
+                       tab.oElement = Nothing
+                       Dim surface = tab.wb.Controls(0)
+                       surface.WindowTarget.OnMessage(Message.Create(surface.Handle, &H201, New IntPtr(1), IntPtr.Zero))
+                       Assert.False(tab.wb.IsWebBrowserContextMenuEnabled)
+                       Assert.Equal("BODY", tab.oElement.TagName)
+                       CloseMainWindow()
+                   End Using
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PageSource_CopiesTheDocumentIntoForm2()
         UI.Run(Sub()
