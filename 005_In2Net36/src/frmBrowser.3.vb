@@ -9,11 +9,7 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
     End Sub
 
     Private Sub SecurityInfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecurityInfoToolStripMenuItem.Click
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Bit40.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Bit56.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Mixed.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Insecure.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Bit128.ToString()
+        frmSecInfo.EncryptLevel.Text = wb.EncryptionLevel.ToString()
         frmSecInfo.ShowDialog()
     End Sub
 
@@ -421,11 +417,7 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
     End Sub
 
     Private Sub SiteSecurityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SiteSecurityToolStripMenuItem.Click
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Bit40.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Bit56.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Mixed.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Insecure.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Bit128.ToString()
+        frmSecInfo.EncryptLevel.Text = wb.EncryptionLevel.ToString()
         frmSecInfo.ShowDialog()
     End Sub
 
@@ -435,11 +427,7 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
     End Sub
 
     Private Sub PictureBox2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Bit40.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Bit56.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Mixed.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Insecure.ToString()
-        frmSecInfo.EncryptLevel.Text = WebBrowserEncryptionLevel.Bit128.ToString()
+        frmSecInfo.EncryptLevel.Text = wb.EncryptionLevel.ToString()
         frmSecInfo.ShowDialog()
     End Sub
 

@@ -219,7 +219,7 @@ Public Class TabTests
     End Sub
 
     <Fact>
-    Public Sub SecurityInfo_FillsEncryptLevel()
+    Public Sub SecurityInfo_ShowsTheEncryptLevelOfThePage()
         UI.Run(Sub()
                    Using web As New WebServer(), dismiss = UI.Dismiss(Of warning)()
                        Dim main = StartMainWindow(web.Add("/a", Page("a")))
@@ -229,7 +229,7 @@ Public Class TabTests
                                        dialog.DialogResult = DialogResult.Cancel
                                    End Sub)
                        TabItem(main, "SecurityInfoToolStripMenuItem").PerformClick()
-                       Assert.Contains(shown, [Enum].GetNames(GetType(WebBrowserEncryptionLevel)))
+                       Assert.Equal("Insecure", shown)
                        CloseMainWindow()
                    End Using
                End Sub)
