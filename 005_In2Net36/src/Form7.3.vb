@@ -6,10 +6,8 @@ Partial Public Class Form7
     Private Sub CloseWindowToolStripMenuItem_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseWindowToolStripMenuItem.Click
         ' Wscript resolves the script name against the process's current working directory, not
         ' the folder of this executable.
-        Shell("Wscript.exe window.vbs", AppWinStyle.MinimizedFocus)
-
         Try
-
+            Shell("Wscript.exe window.vbs", AppWinStyle.MinimizedFocus)
         Catch f As System.IO.FileNotFoundException
             MessageBox.Show("The In2Net 3.8 new window is not found in this drive.", Text, MessageBoxButtons.AbortRetryIgnore, MessageBoxIcon.Error)
         End Try
@@ -421,15 +419,16 @@ Partial Public Class Form7
 
                         Dim request As WebRequest = WebRequest.Create(FaviconUriInString)
                         ' The download is synchronous on the UI thread, so a slow site stalls the
-                        ' tab switch until it responds.
-                        Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
+                        ' tab switch until it responds. The response is closed once the icon is read.
+                        Using response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
 
-                        Dim responseStream As Stream = response.GetResponseStream()
-                        ' A response that is not a decodable image throws here, and the inner
-                        ' Catch substitutes the bundled image.
-                        Dim somebitmap As Image = Image.FromStream(responseStream)
+                            Dim responseStream As Stream = response.GetResponseStream()
+                            ' A response that is not a decodable image throws here, and the inner
+                            ' Catch substitutes the bundled image. The copy outlives the stream.
+                            Dim somebitmap As Image = New Bitmap(Image.FromStream(responseStream))
 
-                        PictureBox1.Image = somebitmap
+                            PictureBox1.Image = somebitmap
+                        End Using
 
                     End If
 
@@ -458,8 +457,7 @@ Partial Public Class Form7
     Private Sub AlwaysAllowPopUpsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlwaysAllowPopUpsToolStripMenuItem.Click
         If AlwaysAllowPopUpsToolStripMenuItem.Checked = True Then
             AlwaysAllowPopUpsToolStripMenuItem.Checked = False
-        End If
-        If AlwaysAllowPopUpsToolStripMenuItem.Checked = False Then
+        ElseIf AlwaysAllowPopUpsToolStripMenuItem.Checked = False Then
             AlwaysAllowPopUpsToolStripMenuItem.Checked = True
 
         End If

@@ -116,12 +116,14 @@ Partial Public Class frmPrivateBrowser
             Form7.ComboBox1.Text = "      " & WebBrowser1.Url.ToString
 
             ' Plain http is shown dark red on white, and https green on ivory with PictureBox95
-            ' shown. A page that is neither keeps the previous colours.
+            ' shown, which every other page hides. A page that is neither keeps the previous
+            ' colours.
             If Form7.ComboBox1.Text.StartsWith("      " & "http://") Then
                 Form7.ComboBox1.ForeColor = Color.DarkRed
                 Form7.ComboBox1.BackColor = Color.White
             End If
             Form7.Label4.Visible = False
+            Form7.PictureBox95.Visible = False
 
             If Form7.ComboBox1.Text.StartsWith("      " & "https://") Then
                 Form7.ComboBox1.ForeColor = Color.Green
@@ -142,10 +144,12 @@ Partial Public Class frmPrivateBrowser
                         ' A synchronous request on the UI thread. Any failure, such as a 404 or a
                         ' stream that is not an image, ends in the Catch, which shows the built-in
                         ' icon.
-                        Dim response As System.Net.HttpWebResponse = request.GetResponse
-                        Dim responseStream As System.IO.Stream = response.GetResponseStream
-                        Dim bmp As System.Drawing.Image = System.Drawing.Image.FromStream(responseStream)
-                        Form7.PictureBox1.Image = bmp
+                        ' The response is closed once the icon is read; the copy outlives it.
+                        Using response As System.Net.HttpWebResponse = request.GetResponse
+                            Dim responseStream As System.IO.Stream = response.GetResponseStream
+                            Dim bmp As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(responseStream))
+                            Form7.PictureBox1.Image = bmp
+                        End Using
                     End If
                 Else
                     Form7.PictureBox1.Image = My.Resources._21
@@ -201,6 +205,9 @@ Partial Public Class frmPrivateBrowser
         End Try
     End Sub
     Private Sub WebBrowser1_NewWindow(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles WebBrowser1.NewWindow
+        ' A pop-up is blocked, and the notice shown, unless the site is on the allowed list.
+        e.Cancel = True
+        Form7.MenuStrip1.Visible = True
         For Each Lst In My.Settings.PopUp
             If Not CType(Form7.TabControl1.SelectedTab.Controls(0), WebBrowser).Document.Domain.Contains(Lst) Then
                 e.Cancel = True

@@ -67,12 +67,17 @@ Public Class PrivateWindowTests
             UI.Run(Sub()
                        Dim window = OpenWindow()
                        Dim tab = CType(window.TabControl1.SelectedTab.Controls(0), WebBrowser)
+                       Dim secure = page.Replace("http:", "https:")
+                       tab.Navigate(secure)
+                       Assert.True(UI.WaitFor(Function() window.ComboBox1.Text = "      " & secure))
+                       Assert.True(window.PictureBox95.Visible, "an https page shows its marker")
                        window.ComboBox1.Text = page
                        MainWindowTests.PressEnter(window)
                        Assert.True(UI.WaitFor(Function() window.ComboBox1.Text = "      " & page))
                        Assert.Equal(page, tab.Url.AbsoluteUri)
                        Assert.Equal(Color.DarkRed, window.ComboBox1.ForeColor)
                        Assert.Equal(Color.White, window.ComboBox1.BackColor)
+                       Assert.False(window.PictureBox95.Visible, "an http page hides the https marker")
                    End Sub)
         End Using
     End Sub
