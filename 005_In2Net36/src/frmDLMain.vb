@@ -15,7 +15,7 @@ Public Class frmDLMain
 
 #Region "Download"
 
-    Private Const URL_MESSAGE As String = "http://updates.example/in2net.zip"
+    Private Const URL_MESSAGE As String = "https://updates.example/in2net.zip"
     Private Const DIR_MESSAGE As String = "\"
     Private WithEvents _Downloader As WebFileDownloader
 
@@ -99,6 +99,7 @@ Public Class frmDLMain
 
     Private Sub _Downloader_FileDownloadFailed(ByVal ex As System.Exception) Handles _Downloader.FileDownloadFailed
         MessageBox.Show("Error: " & ex.Message)
+        Timer2.Stop()
         cmdClose.Enabled = True
         cmdDownload.Enabled = True
     End Sub
@@ -184,6 +185,7 @@ Public Class frmDLMain
             _Downloader.DownloadFileWithProgress(txtURL.Text, "in2net.zip")
         Catch ex As System.Exception
             MessageBox.Show("ERROR: " & ex.Message)
+            Timer2.Stop()
             cmdClose.Enabled = True
             cmdDownload.Enabled = True
             Return

@@ -185,6 +185,7 @@ Public Class DialogTests
                    Assert.False(offer.Visible)
                    Assert.NotNull(downloader)
                    Assert.True(downloader.Visible)
+                   Assert.StartsWith("https://", downloader.txtURL.Text)
                    downloader.Close()
                End Sub)
     End Sub
