@@ -214,13 +214,11 @@ Partial Public Class Form1
         Me.Font = FontDialog1.Font
         frmBrowser.Font = FontDialog1.Font
         frmBrowser.StatusStrip2.Font = FontDialog1.Font
-        ' These five controls take My.Settings.Font, which at this point still holds the font from
-        ' before this Apply, because it is updated only on the last line.
-        Form2.MenuStrip1.Font = My.Settings.Font
-        Form2.TextBox1.Font = My.Settings.Font
-        Form8.Label1.Font = My.Settings.Font
-        Form8.Ok.Font = My.Settings.Font
-        Form8.Cancel.Font = My.Settings.Font
+        Form2.MenuStrip1.Font = FontDialog1.Font
+        Form2.TextBox1.Font = FontDialog1.Font
+        Form8.Label1.Font = FontDialog1.Font
+        Form8.Ok.Font = FontDialog1.Font
+        Form8.Cancel.Font = FontDialog1.Font
 
         Form2.Font = FontDialog1.Font
         Form4.Font = FontDialog1.Font
@@ -403,7 +401,10 @@ Partial Public Class Form1
             If MsgBox("You are sure you want to close all tabs?", MsgBoxStyle.YesNo, "In2Net 4") = MsgBoxResult.Yes Then
                 ' The local variable named ts below hides the bookmarks-bar field ts within this
                 ' block. It only holds the single replacement tab page, which opens the Google
-                ' home page.
+                ' home page. The closed pages are disposed with their browsers.
+                For Each page As Control In QRibbon1.Controls.Cast(Of Control)().ToList()
+                    page.Dispose()
+                Next
                 QRibbon1.Controls.Clear()
                 [int] = 0
                 Dim FormNewBrowser As frmBrowser = New frmBrowser()

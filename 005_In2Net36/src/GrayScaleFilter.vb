@@ -189,6 +189,7 @@ Public Class GrayScaleFilter
         ' The copy is both source and target, so the matrix result replaces the copy's own pixels.
         graphics_rgb_8.DrawImage(image_rgb_8, New Rectangle(0, 0, img.Width, img.Height), 0, 0, img.Width, img.Height, GraphicsUnit.Pixel, attributes)
         graphics_rgb_8.Dispose()
+        attributes.Dispose()
 
         Return image_rgb_8
     End Function

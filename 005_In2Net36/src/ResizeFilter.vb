@@ -36,6 +36,7 @@ Public Class ResizeFilter
         graphic.InterpolationMode = Interpolation
 
         graphic.DrawImage(img, 0, 0, _width, _height)
+        graphic.Dispose()
 
         Return stretch
     End Function

@@ -615,12 +615,10 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
         Call DetectFeeds()
 
         If Not wb.Url.AbsoluteUri.Contains("browserhome.example") Then
-            Form1.QRibbon1.ActiveTabPage.Icon = AppManager.GetFavIcon(wb.Document.Domain & "/favicon.ico")
+            CType(wb.Parent, QTabPage).Icon = AppManager.GetFavIcon(wb.Document.Domain & "/favicon.ico")
         Else
-            Form1.QRibbon1.ActiveTabPage.Icon = My.Resources.In2Net_3_8
+            CType(wb.Parent, QTabPage).Icon = My.Resources.In2Net_3_8
         End If
-        StatusStrip2.Visible = False
-        ButtonX6.Visible = False
         If Not in2private Then
             My.Settings.History.Add(wb.Url.AbsoluteUri)
             ComboBox1.Items.Add(wb.Url.AbsoluteUri)
@@ -636,8 +634,10 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
         End If
 
         ' Setting the text raises ComboBox1_TextChanged whenever the address differs, which shows
-        ' the go button and StatusStrip2 again after they were hidden above.
+        ' the go button and StatusStrip2, so they are hidden after it.
         ComboBox1.Text = wb.Url.ToString
+        StatusStrip2.Visible = False
+        ButtonX6.Visible = False
         If ComboBox1.Text.StartsWith("http://") Then
             ComboBox1.ForeColor = Color.Black
             ComboBox1.BackColor = Color.White
@@ -665,8 +665,8 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
 
     Private Sub wb_DocumentTitleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles wb.DocumentTitleChanged
 
-        ' Titles whichever ribbon tab page is active with this browser's document title.
-        Form1.QRibbon1.ActiveTabPage.Text = wb.DocumentTitle
+        ' Titles the ribbon tab page that holds this browser with its document title.
+        wb.Parent.Text = wb.DocumentTitle
 
     End Sub
 
