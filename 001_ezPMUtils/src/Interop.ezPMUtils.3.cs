@@ -1164,11 +1164,42 @@ namespace ezPMUtils {
         }
 
         /// <summary>
-        /// Runs Finalize directly, then tells the runtime not to run the finalizer again, so that
-        /// cleanup happens once and at a known time.
+        /// Unadvises every sink still connected and releases the connection point, once: both
+        /// fields are null afterwards. A COM object that is already gone is not an error here,
+        /// since this also runs from the finalizer.
+        /// </summary>
+        private void Cleanup() {
+            try {
+                System.Threading.Monitor.Enter(this);
+                if ((m_ConnectionPoint == null)) {
+                    return;
+                }
+                try {
+                    foreach (IGameControllerEvents_SinkHelper tempSinkHelper in m_aEventSinkHelpers) {
+                        m_ConnectionPoint.Unadvise(tempSinkHelper.m_dwCookie);
+                    }
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+                catch (System.Exception) {
+                }
+                m_ConnectionPoint = null;
+                m_aEventSinkHelpers = null;
+            }
+            finally {
+                System.Threading.Monitor.Exit(this);
+            }
+        }
+
+        ~IGameControllerEvents_EventProvider() {
+            Cleanup();
+        }
+
+        /// <summary>
+        /// Runs the cleanup, then tells the runtime not to run the finalizer, so that cleanup
+        /// happens once and at a known time.
         /// </summary>
         public void Dispose() {
-            Finalize();
+            Cleanup();
             System.GC.SuppressFinalize(this);
         }
     }

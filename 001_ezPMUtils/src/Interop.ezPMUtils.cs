@@ -159,9 +159,36 @@ namespace ezPMUtils
             m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)RCWObject;
         }
 
+        /// <summary>
+        /// Unadvises every sink still connected and releases the connection point, once: both
+        /// fields are null afterwards. A COM object that is already gone is not an error here,
+        /// since this also runs from the finalizer.
+        /// </summary>
+        private void Cleanup()
+        {
+            lock (this)
+            {
+                try
+                {
+                    if (m_ConnectionPoint == null) return;
+                    foreach (IContentHostEvents_SinkHelper h in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                    Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+                catch (Exception) { }
+                m_ConnectionPoint = null;
+                m_aEventSinkHelpers = null;
+            }
+        }
+
+        ~IContentHostEvents_EventProvider()
+        {
+            Cleanup();
+        }
+
         public void Dispose()
         {
-            this.Finalize();
+            Cleanup();
             GC.SuppressFinalize(this);
         }
     }
@@ -326,9 +353,36 @@ namespace ezPMUtils
             m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)RCWObject;
         }
 
+        /// <summary>
+        /// Unadvises every sink still connected and releases the connection point, once: both
+        /// fields are null afterwards. A COM object that is already gone is not an error here,
+        /// since this also runs from the finalizer.
+        /// </summary>
+        private void Cleanup()
+        {
+            lock (this)
+            {
+                try
+                {
+                    if (m_ConnectionPoint == null) return;
+                    foreach (IWindowGroupEvents_SinkHelper h in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                    Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+                catch (Exception) { }
+                m_ConnectionPoint = null;
+                m_aEventSinkHelpers = null;
+            }
+        }
+
+        ~IWindowGroupEvents_EventProvider()
+        {
+            Cleanup();
+        }
+
         public void Dispose()
         {
-            this.Finalize();
+            Cleanup();
             GC.SuppressFinalize(this);
         }
     }
@@ -597,9 +651,36 @@ namespace ezPMUtils
             m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)RCWObject;
         }
 
+        /// <summary>
+        /// Unadvises every sink still connected and releases the connection point, once: both
+        /// fields are null afterwards. A COM object that is already gone is not an error here,
+        /// since this also runs from the finalizer.
+        /// </summary>
+        private void Cleanup()
+        {
+            lock (this)
+            {
+                try
+                {
+                    if (m_ConnectionPoint == null) return;
+                    foreach (IDRMClientV2Events_SinkHelper h in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                    Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+                catch (Exception) { }
+                m_ConnectionPoint = null;
+                m_aEventSinkHelpers = null;
+            }
+        }
+
+        ~IDRMClientV2Events_EventProvider()
+        {
+            Cleanup();
+        }
+
         public void Dispose()
         {
-            this.Finalize();
+            Cleanup();
             GC.SuppressFinalize(this);
         }
     }
@@ -758,9 +839,36 @@ namespace ezPMUtils
             m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)RCWObject;
         }
 
+        /// <summary>
+        /// Unadvises every sink still connected and releases the connection point, once: both
+        /// fields are null afterwards. A COM object that is already gone is not an error here,
+        /// since this also runs from the finalizer.
+        /// </summary>
+        private void Cleanup()
+        {
+            lock (this)
+            {
+                try
+                {
+                    if (m_ConnectionPoint == null) return;
+                    foreach (INamedStringsAXEvents_SinkHelper h in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                    Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+                catch (Exception) { }
+                m_ConnectionPoint = null;
+                m_aEventSinkHelpers = null;
+            }
+        }
+
+        ~INamedStringsAXEvents_EventProvider()
+        {
+            Cleanup();
+        }
+
         public void Dispose()
         {
-            this.Finalize();
+            Cleanup();
             GC.SuppressFinalize(this);
         }
     }
