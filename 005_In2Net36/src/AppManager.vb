@@ -3,8 +3,8 @@ Imports System.Net
 Imports Qios.DevSuite.Components
 
 ''' <summary>
-''' Tab and web image services for frmBrowser: a new tab in Form1, an image from the web, a site's
-''' icon.
+''' Tab and web image services for frmBrowser: a new tab in Form1, an image from the web (also
+''' Form7's site icons), a site's icon.
 ''' </summary>
 Public Class AppManager
 
@@ -28,7 +28,7 @@ Public Class AppManager
     End Sub
 
     ''' <summary>
-    ''' Downloads the image at url into the box.
+    ''' Downloads the image at url into the box; the connection is closed once it is read.
     ''' </summary>
     Public Shared Sub LoadWebImageToPictureBox(ByVal Box As PictureBox, ByVal url As String)
         Using client As New WebClient()

@@ -417,18 +417,10 @@ Partial Public Class Form7
 
                         Dim FaviconUriInString As String = "http://" & u.Host & "/favicon.ico"
 
-                        Dim request As WebRequest = WebRequest.Create(FaviconUriInString)
                         ' The download is synchronous on the UI thread, so a slow site stalls the
-                        ' tab switch until it responds. The response is closed once the icon is read.
-                        Using response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
-
-                            Dim responseStream As Stream = response.GetResponseStream()
-                            ' A response that is not a decodable image throws here, and the inner
-                            ' Catch substitutes the bundled image. The copy outlives the stream.
-                            Dim somebitmap As Image = New Bitmap(Image.FromStream(responseStream))
-
-                            PictureBox1.Image = somebitmap
-                        End Using
+                        ' tab switch until it responds. A response that is not a decodable image
+                        ' throws, and the inner Catch substitutes the bundled image.
+                        AppManager.LoadWebImageToPictureBox(PictureBox1, FaviconUriInString)
 
                     End If
 

@@ -139,17 +139,11 @@ Partial Public Class frmPrivateBrowser
                 If Form7.ComboBox1.Text.Contains("jimdo.com") = False Then
                     If (Address.HostNameType = UriHostNameType.Dns) Then
                         Dim ImgUrl As String = "http://" & Address.Host & "/favicon.ico"
-                        Dim request As System.Net.WebRequest = System.Net.HttpWebRequest.Create(ImgUrl)
 
                         ' A synchronous request on the UI thread. Any failure, such as a 404 or a
                         ' stream that is not an image, ends in the Catch, which shows the built-in
                         ' icon.
-                        ' The response is closed once the icon is read; the copy outlives it.
-                        Using response As System.Net.HttpWebResponse = request.GetResponse
-                            Dim responseStream As System.IO.Stream = response.GetResponseStream
-                            Dim bmp As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(responseStream))
-                            Form7.PictureBox1.Image = bmp
-                        End Using
+                        AppManager.LoadWebImageToPictureBox(Form7.PictureBox1, ImgUrl)
                     End If
                 Else
                     Form7.PictureBox1.Image = My.Resources._21

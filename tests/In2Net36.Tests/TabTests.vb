@@ -176,6 +176,7 @@ Public Class TabTests
                        MySettings.Default.UseInternalMenu = True
                        tab.wb.IsWebBrowserContextMenuEnabled = True
                        tab.oElement = Nothing
+                       ' The press alone, as MainWindowTests.Click's move first would look the element up.
                        Dim surface = tab.wb.Controls(0)
                        surface.WindowTarget.OnMessage(Message.Create(surface.Handle, &H201, New IntPtr(1), IntPtr.Zero))
                        Assert.False(tab.wb.IsWebBrowserContextMenuEnabled)
