@@ -41,19 +41,19 @@ namespace EltaBex
         /// The native object calls every advised sink for every event, so a sink built for another
         /// event kind finds this field null and quietly ignores the call.
         /// </summary>
-        public void OnConnectionStatusChanged(int a)
+        public void OnConnectionStatusChanged(int iStatusCode)
         {
             if (this.m_OnConnectionStatusChangedDelegate != null)
             {
-                this.m_OnConnectionStatusChangedDelegate(a);
+                this.m_OnConnectionStatusChangedDelegate(iStatusCode);
                 return;
             }
         }
-        public void OnFinishedReceiving(int a)
+        public void OnFinishedReceiving(int iErrCode)
         {
             if (this.m_OnFinishedReceivingDelegate != null)
             {
-                this.m_OnFinishedReceivingDelegate(a);
+                this.m_OnFinishedReceivingDelegate(iErrCode);
                 return;
             }
         }
@@ -62,11 +62,11 @@ namespace EltaBex
         /// are two sinks; a call OnReceivedImage(5000, 7) reaches both, the first passes (5000, 7)
         /// to its delegate and the second does nothing.
         /// </summary>
-        public void OnReceivedImage(int a, int b)
+        public void OnReceivedImage(int iImageLen, int tTimeStamp)
         {
             if (this.m_OnReceivedImageDelegate != null)
             {
-                this.m_OnReceivedImageDelegate(a, b);
+                this.m_OnReceivedImageDelegate(iImageLen, tTimeStamp);
                 return;
             }
         }
@@ -74,11 +74,11 @@ namespace EltaBex
         /// Passes both integers to the delegate unchanged, in the same order the native side sent
         /// them.
         /// </summary>
-        public void OnResize(int a, int b)
+        public void OnResize(int iNewWidth, int iNewHeight)
         {
             if (this.m_OnResizeDelegate != null)
             {
-                this.m_OnResizeDelegate(a, b);
+                this.m_OnResizeDelegate(iNewWidth, iNewHeight);
                 return;
             }
         }
@@ -97,19 +97,19 @@ namespace EltaBex
         /// Like the other single-integer callbacks, the value is forwarded as an int with no
         /// conversion.
         /// </summary>
-        public void OnSuperModeChanged(int a)
+        public void OnSuperModeChanged(int bSuper)
         {
             if (this.m_OnSuperModeChangedDelegate != null)
             {
-                this.m_OnSuperModeChangedDelegate(a);
+                this.m_OnSuperModeChangedDelegate(bSuper);
                 return;
             }
         }
-        public void OnHideSuper(int a)
+        public void OnHideSuper(int bHideSuper)
         {
             if (this.m_OnHideSuperDelegate != null)
             {
-                this.m_OnHideSuperDelegate(a);
+                this.m_OnHideSuperDelegate(bHideSuper);
                 return;
             }
         }
