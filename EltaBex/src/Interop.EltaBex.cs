@@ -158,7 +158,7 @@ namespace EltaBex
             System.Runtime.InteropServices.ComTypes.IConnectionPoint iConnectionPoint = null;
             // The 16 bytes become the Guid passed by reference to FindConnectionPoint to choose
             // which connection point to fetch.
-            Guid tmp = new Guid(new byte[]
+            Guid connectionPointIid = new Guid(new byte[]
 			{
 				63,
 				34,
@@ -177,7 +177,7 @@ namespace EltaBex
 				2,
 				119
 			});
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out iConnectionPoint);
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref connectionPointIid, out iConnectionPoint);
             this.m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)iConnectionPoint;
             // A fresh list is created here on every re-initialisation, so sinks from an earlier,
             // released connection point are never carried over.
