@@ -178,7 +178,7 @@ namespace EltaBex
 				119
 			});
             this.m_ConnectionPointContainer.FindConnectionPoint(ref connectionPointIid, out iConnectionPoint);
-            this.m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)iConnectionPoint;
+            this.m_ConnectionPoint = iConnectionPoint;
             // A fresh list is created here on every re-initialisation, so sinks from an earlier,
             // released connection point are never carried over.
             this.m_aEventSinkHelpers = new ArrayList();
