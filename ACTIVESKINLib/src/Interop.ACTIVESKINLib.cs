@@ -263,7 +263,7 @@ namespace ACTIVESKINLib {
             // Uses the out parameter form of the ComTypes interface; the found point comes back in
             // pCP.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-            this.m_ConnectionPoint = ((global::System.Runtime.InteropServices.ComTypes.IConnectionPoint)(pCP));
+            this.m_ConnectionPoint = pCP;
             // A new, empty list each time; helpers from an earlier connection were dropped with
             // the old list and never carry over.
             this.m_aEventSinkHelpers = new global::System.Collections.ArrayList();
