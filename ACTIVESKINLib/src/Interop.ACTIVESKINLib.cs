@@ -211,7 +211,7 @@ namespace ACTIVESKINLib {
         }
     }
     
-    internal sealed partial class _ISkinEvents_EventProvider : _ISkinEvents_Event, System.IDisposable {
+    internal sealed class _ISkinEvents_EventProvider : _ISkinEvents_Event, System.IDisposable {
         
         /// <summary>
         /// Held from the constructor and used only by Init, which may run many times, because the
