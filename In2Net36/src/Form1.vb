@@ -54,7 +54,7 @@ Partial Public Class Form1
     ''' This is a one-shot veto. When it is True, the next close attempt is cancelled and the flag
     ''' is cleared, so the attempt after that proceeds.
     ''' </summary>
-    Public newwinodw As Boolean = False
+    Public newWindow As Boolean = False
     Public in2private As Boolean = False
     ''' <summary>
     ''' On Error Resume Next lets every step run even if an earlier one throws. The URL written to
@@ -65,9 +65,9 @@ Partial Public Class Form1
 
         On Error Resume Next
 
-        If newwinodw = True Then
+        If newWindow = True Then
             e.Cancel = True
-            newwinodw = False
+            newWindow = False
         End If
         If in2private = False Then
             If My.Settings.autosave = False Then

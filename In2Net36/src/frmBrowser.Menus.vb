@@ -276,7 +276,7 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
     Private Sub CloseWindowToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseWindowToolStripMenuItem.Click
         ' The flag on Form1 is set before Application.Restart, which closes the running
         ' application and starts it again.
-        Form1.newwinodw = True
+        Form1.newWindow = True
 
         Application.Restart()
 

@@ -254,7 +254,7 @@ Public Class MainWindowTests
         MyProject.Forms.frmBrowser.RadioButton1.Checked = False
         Dim main = MyProject.Forms.m_Form1
         If main IsNot Nothing AndAlso Not main.IsDisposed Then
-            main.newwinodw = False
+            main.newWindow = False
             main.Close()
         End If
         MyProject.Forms.Form1 = Nothing
