@@ -62,7 +62,7 @@ namespace ezPMUtils {
             // both fields stay unchanged, the caller's finally block releases the lock, and the
             // next add_ call tries Init again.
             m_ConnectionPointContainer.FindConnectionPoint(ref tempGuid, out tempConnectionPoint);
-            m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tempConnectionPoint));
+            m_ConnectionPoint = tempConnectionPoint;
             // A new list is made on every Init. Init only runs when the connection point is null,
             // and the last remove_ also nulls the list, so no sinks from an earlier session are
             // lost here.

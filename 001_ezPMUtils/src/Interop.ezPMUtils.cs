@@ -78,11 +78,11 @@ namespace ezPMUtils
         private void Init()
         {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid g = new Guid(new byte[] { (byte)101, (byte)142, (byte)57, (byte)40, (byte)3, (byte)87, (byte)190, (byte)67, (byte)131, (byte)200, (byte)192, (byte)93, (byte)173, (byte)69, (byte)249, (byte)135 });
+            Guid g = new Guid(new byte[] { 101, 142, 57, 40, 3, 87, 190, 67, 131, 200, 192, 93, 173, 69, 249, 135 });
             // On a failed lookup the interop layer throws, m_ConnectionPoint stays null and the
             // list is not created, so the next add tries the lookup again.
             m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)tmp;
+            m_ConnectionPoint = tmp;
             // The list is created together with the connection point so that both are null or both
             // are set.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -102,12 +102,12 @@ namespace ezPMUtils
                 IContentHostEvents_SinkHelper helper = new IContentHostEvents_SinkHelper();
                 int cookie = 0;
                 // If Advise throws, the helper is never stored and the list is unchanged.
-                m_ConnectionPoint.Advise((object)helper, out cookie);
+                m_ConnectionPoint.Advise(helper, out cookie);
                 helper.m_dwCookie = cookie;
                 // Stored after the cookie; the null check in the sink covers events that arrive
                 // before this line.
                 helper.m_OnActivateDelegate = handler;
-                m_aEventSinkHelpers.Add((object)helper);
+                m_aEventSinkHelpers.Add(helper);
             }
         }
 
@@ -235,9 +235,9 @@ namespace ezPMUtils
         private void Init()
         {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid g = new Guid(new byte[] { (byte)31, (byte)235, (byte)85, (byte)65, (byte)5, (byte)187, (byte)132, (byte)65, (byte)161, (byte)170, (byte)190, (byte)205, (byte)62, (byte)9, (byte)234, (byte)143 });
+            Guid g = new Guid(new byte[] { 31, 235, 85, 65, 5, 187, 132, 65, 161, 170, 190, 205, 62, 9, 234, 143 });
             m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)tmp;
+            m_ConnectionPoint = tmp;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -251,10 +251,10 @@ namespace ezPMUtils
                 if (m_ConnectionPoint == null) Init();
                 IWindowGroupEvents_SinkHelper helper = new IWindowGroupEvents_SinkHelper();
                 int cookie = 0;
-                m_ConnectionPoint.Advise((object)helper, out cookie);
+                m_ConnectionPoint.Advise(helper, out cookie);
                 helper.m_dwCookie = cookie;
                 helper.m_OnActivateDelegate = handler;
-                m_aEventSinkHelpers.Add((object)helper);
+                m_aEventSinkHelpers.Add(helper);
             }
         }
 
@@ -303,10 +303,10 @@ namespace ezPMUtils
                 if (m_ConnectionPoint == null) Init();
                 IWindowGroupEvents_SinkHelper helper = new IWindowGroupEvents_SinkHelper();
                 int cookie = 0;
-                m_ConnectionPoint.Advise((object)helper, out cookie);
+                m_ConnectionPoint.Advise(helper, out cookie);
                 helper.m_dwCookie = cookie;
                 helper.m_OnDataDelegate = handler;
-                m_aEventSinkHelpers.Add((object)helper);
+                m_aEventSinkHelpers.Add(helper);
             }
         }
 
@@ -433,9 +433,9 @@ namespace ezPMUtils
         private void Init()
         {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid g = new Guid(new byte[] { (byte)80, (byte)31, (byte)242, (byte)146, (byte)206, (byte)138, (byte)7, (byte)76, (byte)178, (byte)87, (byte)44, (byte)250, (byte)30, (byte)118, (byte)145, (byte)49 });
+            Guid g = new Guid(new byte[] { 80, 31, 242, 146, 206, 138, 7, 76, 178, 87, 44, 250, 30, 118, 145, 49 });
             m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)tmp;
+            m_ConnectionPoint = tmp;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -452,10 +452,10 @@ namespace ezPMUtils
                 int cookie = 0;
                 // Advise gives the connection point a reference to the helper, so COM keeps
                 // calling it until Unadvise, while on the .NET side only the list refers to it.
-                m_ConnectionPoint.Advise((object)helper, out cookie);
+                m_ConnectionPoint.Advise(helper, out cookie);
                 helper.m_dwCookie = cookie;
                 helper.m_OnActivateDelegate = handler;
-                m_aEventSinkHelpers.Add((object)helper);
+                m_aEventSinkHelpers.Add(helper);
             }
         }
 
@@ -505,10 +505,10 @@ namespace ezPMUtils
                 if (m_ConnectionPoint == null) Init();
                 IDRMClientV2Events_SinkHelper helper = new IDRMClientV2Events_SinkHelper();
                 int cookie = 0;
-                m_ConnectionPoint.Advise((object)helper, out cookie);
+                m_ConnectionPoint.Advise(helper, out cookie);
                 helper.m_dwCookie = cookie;
                 helper.m_OnCreateDelegate = handler;
-                m_aEventSinkHelpers.Add((object)helper);
+                m_aEventSinkHelpers.Add(helper);
             }
         }
 
@@ -554,10 +554,10 @@ namespace ezPMUtils
                 if (m_ConnectionPoint == null) Init();
                 IDRMClientV2Events_SinkHelper helper = new IDRMClientV2Events_SinkHelper();
                 int cookie = 0;
-                m_ConnectionPoint.Advise((object)helper, out cookie);
+                m_ConnectionPoint.Advise(helper, out cookie);
                 helper.m_dwCookie = cookie;
                 helper.m_OnDestroyDelegate = handler;
-                m_aEventSinkHelpers.Add((object)helper);
+                m_aEventSinkHelpers.Add(helper);
             }
         }
 
@@ -603,10 +603,10 @@ namespace ezPMUtils
                 if (m_ConnectionPoint == null) Init();
                 IDRMClientV2Events_SinkHelper helper = new IDRMClientV2Events_SinkHelper();
                 int cookie = 0;
-                m_ConnectionPoint.Advise((object)helper, out cookie);
+                m_ConnectionPoint.Advise(helper, out cookie);
                 helper.m_dwCookie = cookie;
                 helper.m_OnRightsChangedDelegate = handler;
-                m_aEventSinkHelpers.Add((object)helper);
+                m_aEventSinkHelpers.Add(helper);
             }
         }
 
@@ -726,9 +726,9 @@ namespace ezPMUtils
         private void Init()
         {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid g = new Guid(new byte[] { (byte)40, (byte)158, (byte)161, (byte)103, (byte)46, (byte)55, (byte)158, (byte)69, (byte)176, (byte)149, (byte)9, (byte)216, (byte)144, (byte)190, (byte)53, (byte)237 });
+            Guid g = new Guid(new byte[] { 40, 158, 161, 103, 46, 55, 158, 69, 176, 149, 9, 216, 144, 190, 53, 237 });
             m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)tmp;
+            m_ConnectionPoint = tmp;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -742,10 +742,10 @@ namespace ezPMUtils
                 if (m_ConnectionPoint == null) Init();
                 INamedStringsAXEvents_SinkHelper helper = new INamedStringsAXEvents_SinkHelper();
                 int cookie = 0;
-                m_ConnectionPoint.Advise((object)helper, out cookie);
+                m_ConnectionPoint.Advise(helper, out cookie);
                 helper.m_dwCookie = cookie;
                 helper.m_OnActivateDelegate = handler;
-                m_aEventSinkHelpers.Add((object)helper);
+                m_aEventSinkHelpers.Add(helper);
             }
         }
 
@@ -791,10 +791,10 @@ namespace ezPMUtils
                 if (m_ConnectionPoint == null) Init();
                 INamedStringsAXEvents_SinkHelper helper = new INamedStringsAXEvents_SinkHelper();
                 int cookie = 0;
-                m_ConnectionPoint.Advise((object)helper, out cookie);
+                m_ConnectionPoint.Advise(helper, out cookie);
                 helper.m_dwCookie = cookie;
                 helper.m_OnLanguageChangedDelegate = handler;
-                m_aEventSinkHelpers.Add((object)helper);
+                m_aEventSinkHelpers.Add(helper);
             }
         }
 
