@@ -77,12 +77,12 @@ namespace ezPMUtils
         /// </summary>
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid g = new Guid(new byte[] { 101, 142, 57, 40, 3, 87, 190, 67, 131, 200, 192, 93, 173, 69, 249, 135 });
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
+            Guid eventInterfaceId = new Guid(new byte[] { 101, 142, 57, 40, 3, 87, 190, 67, 131, 200, 192, 93, 173, 69, 249, 135 });
             // On a failed lookup the interop layer throws, m_ConnectionPoint stays null and the
             // list is not created, so the next add tries the lookup again.
-            m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            m_ConnectionPoint = tmp;
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventInterfaceId, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             // The list is created together with the connection point so that both are null or both
             // are set.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -128,11 +128,11 @@ namespace ezPMUtils
                     int cnt = m_aEventSinkHelpers.Count;
                     for (int i = 0; i < cnt; i++)
                     {
-                        IContentHostEvents_SinkHelper h = (IContentHostEvents_SinkHelper)m_aEventSinkHelpers[i];
-                        if ((h.m_OnActivateDelegate != null) && (h.m_OnActivateDelegate.Equals(handler)))
+                        IContentHostEvents_SinkHelper helper = (IContentHostEvents_SinkHelper)m_aEventSinkHelpers[i];
+                        if ((helper.m_OnActivateDelegate != null) && (helper.m_OnActivateDelegate.Equals(handler)))
                         {
                             m_aEventSinkHelpers.RemoveAt(i);
-                            m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                            m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             // cnt is the count before removal, so cnt <= 1 means the list is now
                             // empty. For example, with one handler added, cnt is 1; its helper is
                             // removed, the connection point is released and both fields become
@@ -171,8 +171,8 @@ namespace ezPMUtils
                 try
                 {
                     if (m_ConnectionPoint == null) return;
-                    foreach (IContentHostEvents_SinkHelper h in m_aEventSinkHelpers)
-                        m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                    foreach (IContentHostEvents_SinkHelper helper in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                     Marshal.ReleaseComObject(m_ConnectionPoint);
                 }
                 catch (Exception) { }
@@ -234,10 +234,10 @@ namespace ezPMUtils
         /// </summary>
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid g = new Guid(new byte[] { 31, 235, 85, 65, 5, 187, 132, 65, 161, 170, 190, 205, 62, 9, 234, 143 });
-            m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            m_ConnectionPoint = tmp;
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
+            Guid eventInterfaceId = new Guid(new byte[] { 31, 235, 85, 65, 5, 187, 132, 65, 161, 170, 190, 205, 62, 9, 234, 143 });
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventInterfaceId, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -269,13 +269,13 @@ namespace ezPMUtils
                     int cnt = m_aEventSinkHelpers.Count;
                     for (int i = 0; i < cnt; i++)
                     {
-                        IWindowGroupEvents_SinkHelper h = (IWindowGroupEvents_SinkHelper)m_aEventSinkHelpers[i];
+                        IWindowGroupEvents_SinkHelper helper = (IWindowGroupEvents_SinkHelper)m_aEventSinkHelpers[i];
                         // Helpers advised for OnData have a null OnActivate delegate and are
                         // skipped here.
-                        if ((h.m_OnActivateDelegate != null) && (h.m_OnActivateDelegate.Equals(handler)))
+                        if ((helper.m_OnActivateDelegate != null) && (helper.m_OnActivateDelegate.Equals(handler)))
                         {
                             m_aEventSinkHelpers.RemoveAt(i);
-                            m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                            m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             // The count covers helpers of both kinds. With one OnActivate handler
                             // and one OnData handler, cnt is 2 here, so the connection point stays
                             // open.
@@ -323,11 +323,11 @@ namespace ezPMUtils
                     int cnt = m_aEventSinkHelpers.Count;
                     for (int i = 0; i < cnt; i++)
                     {
-                        IWindowGroupEvents_SinkHelper h = (IWindowGroupEvents_SinkHelper)m_aEventSinkHelpers[i];
-                        if ((h.m_OnDataDelegate != null) && (h.m_OnDataDelegate.Equals(handler)))
+                        IWindowGroupEvents_SinkHelper helper = (IWindowGroupEvents_SinkHelper)m_aEventSinkHelpers[i];
+                        if ((helper.m_OnDataDelegate != null) && (helper.m_OnDataDelegate.Equals(handler)))
                         {
                             m_aEventSinkHelpers.RemoveAt(i);
-                            m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                            m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             // Releases only when this was the last helper of either kind. For
                             // example, with two OnData handlers, removing the first sees cnt 2 and
                             // keeps the connection, and removing the second sees cnt 1 and
@@ -365,8 +365,8 @@ namespace ezPMUtils
                 try
                 {
                     if (m_ConnectionPoint == null) return;
-                    foreach (IWindowGroupEvents_SinkHelper h in m_aEventSinkHelpers)
-                        m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                    foreach (IWindowGroupEvents_SinkHelper helper in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                     Marshal.ReleaseComObject(m_ConnectionPoint);
                 }
                 catch (Exception) { }
@@ -432,10 +432,10 @@ namespace ezPMUtils
         /// </summary>
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid g = new Guid(new byte[] { 80, 31, 242, 146, 206, 138, 7, 76, 178, 87, 44, 250, 30, 118, 145, 49 });
-            m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            m_ConnectionPoint = tmp;
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
+            Guid eventInterfaceId = new Guid(new byte[] { 80, 31, 242, 146, 206, 138, 7, 76, 178, 87, 44, 250, 30, 118, 145, 49 });
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventInterfaceId, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -472,13 +472,13 @@ namespace ezPMUtils
                     int cnt = m_aEventSinkHelpers.Count;
                     for (int i = 0; i < cnt; i++)
                     {
-                        IDRMClientV2Events_SinkHelper h = (IDRMClientV2Events_SinkHelper)m_aEventSinkHelpers[i];
-                        if ((h.m_OnActivateDelegate != null) && (h.m_OnActivateDelegate.Equals(handler)))
+                        IDRMClientV2Events_SinkHelper helper = (IDRMClientV2Events_SinkHelper)m_aEventSinkHelpers[i];
+                        if ((helper.m_OnActivateDelegate != null) && (helper.m_OnActivateDelegate.Equals(handler)))
                         {
                             m_aEventSinkHelpers.RemoveAt(i);
                             // Unadvise uses this helper's own cookie, so the other sinks on the
                             // same connection point keep receiving events.
-                            m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                            m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             if (cnt <= 1)
                             {
                                 // The connection point wrapper is released here, and Init obtains
@@ -524,11 +524,11 @@ namespace ezPMUtils
                     int cnt = m_aEventSinkHelpers.Count;
                     for (int i = 0; i < cnt; i++)
                     {
-                        IDRMClientV2Events_SinkHelper h = (IDRMClientV2Events_SinkHelper)m_aEventSinkHelpers[i];
-                        if ((h.m_OnCreateDelegate != null) && (h.m_OnCreateDelegate.Equals(handler)))
+                        IDRMClientV2Events_SinkHelper helper = (IDRMClientV2Events_SinkHelper)m_aEventSinkHelpers[i];
+                        if ((helper.m_OnCreateDelegate != null) && (helper.m_OnCreateDelegate.Equals(handler)))
                         {
                             m_aEventSinkHelpers.RemoveAt(i);
-                            m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                            m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             // Release happens only when no helpers of any of the four kinds
                             // remain.
                             if (cnt <= 1)
@@ -573,11 +573,11 @@ namespace ezPMUtils
                     int cnt = m_aEventSinkHelpers.Count;
                     for (int i = 0; i < cnt; i++)
                     {
-                        IDRMClientV2Events_SinkHelper h = (IDRMClientV2Events_SinkHelper)m_aEventSinkHelpers[i];
-                        if ((h.m_OnDestroyDelegate != null) && (h.m_OnDestroyDelegate.Equals(handler)))
+                        IDRMClientV2Events_SinkHelper helper = (IDRMClientV2Events_SinkHelper)m_aEventSinkHelpers[i];
+                        if ((helper.m_OnDestroyDelegate != null) && (helper.m_OnDestroyDelegate.Equals(handler)))
                         {
                             m_aEventSinkHelpers.RemoveAt(i);
-                            m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                            m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             // With handlers for several events still registered, cnt exceeds 1
                             // here and the connection stays open.
                             if (cnt <= 1)
@@ -622,11 +622,11 @@ namespace ezPMUtils
                     int cnt = m_aEventSinkHelpers.Count;
                     for (int i = 0; i < cnt; i++)
                     {
-                        IDRMClientV2Events_SinkHelper h = (IDRMClientV2Events_SinkHelper)m_aEventSinkHelpers[i];
-                        if ((h.m_OnRightsChangedDelegate != null) && (h.m_OnRightsChangedDelegate.Equals(handler)))
+                        IDRMClientV2Events_SinkHelper helper = (IDRMClientV2Events_SinkHelper)m_aEventSinkHelpers[i];
+                        if ((helper.m_OnRightsChangedDelegate != null) && (helper.m_OnRightsChangedDelegate.Equals(handler)))
                         {
                             m_aEventSinkHelpers.RemoveAt(i);
-                            m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                            m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             // For example, with one OnRightsChanged handler and one OnCreate
                             // handler, removing the rights handler sees cnt 2 and leaves the
                             // connection open.
@@ -663,8 +663,8 @@ namespace ezPMUtils
                 try
                 {
                     if (m_ConnectionPoint == null) return;
-                    foreach (IDRMClientV2Events_SinkHelper h in m_aEventSinkHelpers)
-                        m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                    foreach (IDRMClientV2Events_SinkHelper helper in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                     Marshal.ReleaseComObject(m_ConnectionPoint);
                 }
                 catch (Exception) { }
@@ -725,10 +725,10 @@ namespace ezPMUtils
         /// </summary>
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid g = new Guid(new byte[] { 40, 158, 161, 103, 46, 55, 158, 69, 176, 149, 9, 216, 144, 190, 53, 237 });
-            m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            m_ConnectionPoint = tmp;
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
+            Guid eventInterfaceId = new Guid(new byte[] { 40, 158, 161, 103, 46, 55, 158, 69, 176, 149, 9, 216, 144, 190, 53, 237 });
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventInterfaceId, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -762,11 +762,11 @@ namespace ezPMUtils
                     int cnt = m_aEventSinkHelpers.Count;
                     for (int i = 0; i < cnt; i++)
                     {
-                        INamedStringsAXEvents_SinkHelper h = (INamedStringsAXEvents_SinkHelper)m_aEventSinkHelpers[i];
-                        if ((h.m_OnActivateDelegate != null) && (h.m_OnActivateDelegate.Equals(handler)))
+                        INamedStringsAXEvents_SinkHelper helper = (INamedStringsAXEvents_SinkHelper)m_aEventSinkHelpers[i];
+                        if ((helper.m_OnActivateDelegate != null) && (helper.m_OnActivateDelegate.Equals(handler)))
                         {
                             m_aEventSinkHelpers.RemoveAt(i);
-                            m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                            m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             if (cnt <= 1)
                             {
                                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -810,11 +810,11 @@ namespace ezPMUtils
                     int cnt = m_aEventSinkHelpers.Count;
                     for (int i = 0; i < cnt; i++)
                     {
-                        INamedStringsAXEvents_SinkHelper h = (INamedStringsAXEvents_SinkHelper)m_aEventSinkHelpers[i];
-                        if ((h.m_OnLanguageChangedDelegate != null) && (h.m_OnLanguageChangedDelegate.Equals(handler)))
+                        INamedStringsAXEvents_SinkHelper helper = (INamedStringsAXEvents_SinkHelper)m_aEventSinkHelpers[i];
+                        if ((helper.m_OnLanguageChangedDelegate != null) && (helper.m_OnLanguageChangedDelegate.Equals(handler)))
                         {
                             m_aEventSinkHelpers.RemoveAt(i);
-                            m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                            m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             // cnt holds the count before removal, so a value of 1 means this
                             // removal emptied the list.
                             if (cnt <= 1)
@@ -851,8 +851,8 @@ namespace ezPMUtils
                 try
                 {
                     if (m_ConnectionPoint == null) return;
-                    foreach (INamedStringsAXEvents_SinkHelper h in m_aEventSinkHelpers)
-                        m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                    foreach (INamedStringsAXEvents_SinkHelper helper in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                     Marshal.ReleaseComObject(m_ConnectionPoint);
                 }
                 catch (Exception) { }
