@@ -69,86 +69,86 @@ namespace ezPMUtils
         /// object, with no type check or conversion, so its meaning is settled between the event's
         /// source and the attached handler.
         /// </summary>
-        public void OnDataReceived(object a)
+        public void OnDataReceived(object data)
         {
             // A null slot means no handler is attached, so the notification is ignored and the
             // method simply returns. An exception thrown by the handler is not caught here and
             // leaves this method to its caller.
             if (m_OnDataReceivedDelegate != null)
             {
-                m_OnDataReceivedDelegate(a);
+                m_OnDataReceivedDelegate(data);
                 return;
             }
         }
 
-        public void OnPlayerReady(object a)
+        public void OnPlayerReady(object data)
         {
             if (m_OnPlayerReadyDelegate != null)
             {
-                m_OnPlayerReadyDelegate(a);
+                m_OnPlayerReadyDelegate(data);
                 return;
             }
         }
 
-        public void OnEndGame(object a)
+        public void OnEndGame(object data)
         {
             if (m_OnEndGameDelegate != null)
             {
-                m_OnEndGameDelegate(a);
+                m_OnEndGameDelegate(data);
                 return;
             }
         }
 
-        public void OnSaveGame(object a)
+        public void OnSaveGame(object data)
         {
             if (m_OnSaveGameDelegate != null)
             {
-                m_OnSaveGameDelegate(a);
+                m_OnSaveGameDelegate(data);
                 return;
             }
         }
 
-        public void OnClearScore(object a)
+        public void OnClearScore(object data)
         {
             if (m_OnClearScoreDelegate != null)
             {
-                m_OnClearScoreDelegate(a);
+                m_OnClearScoreDelegate(data);
                 return;
             }
         }
 
-        public void OnLoadGame(object a)
+        public void OnLoadGame(object data)
         {
             if (m_OnLoadGameDelegate != null)
             {
-                m_OnLoadGameDelegate(a);
+                m_OnLoadGameDelegate(data);
                 return;
             }
         }
 
-        public void OnNewGame(object a)
+        public void OnNewGame(object data)
         {
             if (m_OnNewGameDelegate != null)
             {
-                m_OnNewGameDelegate(a);
+                m_OnNewGameDelegate(data);
                 return;
             }
         }
 
-        public void OnInitGame(object a)
+        public void OnInitGame(object data)
         {
             if (m_OnInitGameDelegate != null)
             {
-                m_OnInitGameDelegate(a);
+                m_OnInitGameDelegate(data);
                 return;
             }
         }
 
-        public void OnAddPlayer(object a)
+        public void OnAddPlayer(object data)
         {
             if (m_OnAddPlayerDelegate != null)
             {
-                m_OnAddPlayerDelegate(a);
+                m_OnAddPlayerDelegate(data);
                 return;
             }
         }
@@ -157,65 +157,65 @@ namespace ezPMUtils
         /// Forwarded the same way as the others. The method returns void, so anything the handler
         /// computes can only come back through the object it was given.
         /// </summary>
-        public void OnGetGameReplica(object a)
+        public void OnGetGameReplica(object data)
         {
             if (m_OnGetGameReplicaDelegate != null)
             {
-                m_OnGetGameReplicaDelegate(a);
+                m_OnGetGameReplicaDelegate(data);
                 return;
             }
         }
 
-        public void OnApplyGameReplica(object a)
+        public void OnApplyGameReplica(object data)
         {
             if (m_OnApplyGameReplicaDelegate != null)
             {
-                m_OnApplyGameReplicaDelegate(a);
+                m_OnApplyGameReplicaDelegate(data);
                 return;
             }
         }
 
-        public void OnRemovePlayer(object a)
+        public void OnRemovePlayer(object data)
         {
             if (m_OnRemovePlayerDelegate != null)
             {
-                m_OnRemovePlayerDelegate(a);
+                m_OnRemovePlayerDelegate(data);
                 return;
             }
         }
 
-        public void OnCancelAddPlayerQuery(object a)
+        public void OnCancelAddPlayerQuery(object data)
         {
             if (m_OnCancelAddPlayerQueryDelegate != null)
             {
-                m_OnCancelAddPlayerQueryDelegate(a);
+                m_OnCancelAddPlayerQueryDelegate(data);
                 return;
             }
         }
 
-        public void OnAddObserver(object a)
+        public void OnAddObserver(object data)
         {
             if (m_OnAddObserverDelegate != null)
             {
-                m_OnAddObserverDelegate(a);
+                m_OnAddObserverDelegate(data);
                 return;
             }
         }
 
-        public void OnCancelAddObserverQuery(object a)
+        public void OnCancelAddObserverQuery(object data)
         {
             if (m_OnCancelAddObserverQueryDelegate != null)
             {
-                m_OnCancelAddObserverQueryDelegate(a);
+                m_OnCancelAddObserverQueryDelegate(data);
                 return;
             }
         }
 
-        public void OnChangeLanguage(object a)
+        public void OnChangeLanguage(object data)
         {
             if (m_OnChangeLanguageDelegate != null)
             {
-                m_OnChangeLanguageDelegate(a);
+                m_OnChangeLanguageDelegate(data);
                 return;
             }
         }
