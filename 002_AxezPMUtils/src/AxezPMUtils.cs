@@ -406,8 +406,7 @@ namespace AxezPMUtils {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LoadNamedData", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object ret = this.ocx.get_LoadNamedData(name);
-            return ret;
+            return this.ocx.get_LoadNamedData(name);
         }
         
         /// <summary>

@@ -809,8 +809,7 @@ namespace AxezPMUtils
 			{
 				throw new AxHost.InvalidActiveXStateException("get_Str", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			string p0 = this.ocx.get_Str(name);
-			return p0;
+			return this.ocx.get_Str(name);
 		}
 		
 		/// <summary>
@@ -823,8 +822,7 @@ namespace AxezPMUtils
 			{
 				throw new AxHost.InvalidActiveXStateException("get_LanguageName", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			string p1 = this.ocx.get_LanguageName(langCode, native);
-			return p1;
+			return this.ocx.get_LanguageName(langCode, native);
 		}
 		
 		/// <summary>
@@ -837,8 +835,7 @@ namespace AxezPMUtils
 			{
 				throw new AxHost.InvalidActiveXStateException("get_SearchForStrings", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool p0 = this.ocx.get_SearchForStrings(hint);
-			return p0;
+			return this.ocx.get_SearchForStrings(hint);
 		}
 		
 		/// <summary>
@@ -851,8 +848,7 @@ namespace AxezPMUtils
 			{
 				throw new AxHost.InvalidActiveXStateException("get_LoadXML", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool p0 = this.ocx.get_LoadXML(xML);
-			return p0;
+			return this.ocx.get_LoadXML(xML);
 		}
 		
 		/// <summary>
