@@ -491,7 +491,7 @@ namespace AxezPMUtils {
         }
         
         /// <summary>
-        /// In the shown code only the sink calls this. It invokes every subscribed handler in
+        /// Only the sink calls this. It invokes every subscribed handler in
         /// subscription order with the sender the sink supplies. With no subscribers the callback
         /// is ignored.
         /// </summary>
