@@ -14,7 +14,7 @@ namespace ezPMUtils {
     using System.Runtime.CompilerServices;
     
     
-    internal sealed partial class IGameControllerEvents_EventProvider : IGameControllerEvents_Event, IDisposable {
+    internal sealed class IGameControllerEvents_EventProvider : IGameControllerEvents_Event, IDisposable {
         /// <summary>
         /// Set once by the constructor and never cleared, so Init can be run again after the
         /// connection point has been released.
