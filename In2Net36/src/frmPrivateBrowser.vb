@@ -35,8 +35,7 @@ Partial Public Class frmPrivateBrowser
         End If
         ' Re-reads the element under the pointer, so the context menu opened by this click sees
         ' the element that was clicked.
-        Dim DownPoint As New Point(e.ClientMousePosition.X, e.ClientMousePosition.Y)
-        oElement = oDoc.GetElementFromPoint(DownPoint)
+        oElement = oDoc.GetElementFromPoint(New Point(e.ClientMousePosition.X, e.ClientMousePosition.Y))
     End Sub
     
 
@@ -95,10 +94,9 @@ Partial Public Class frmPrivateBrowser
                 ' up its own prompt.
                 For Each lst In My.Settings.BlackList
                     If WebBrowser1.Url.AbsoluteUri.Contains(lst) Then
-                        ' Style 4 shows Yes and No buttons. Only No leaves the page, going back if
+                        ' YesNo shows Yes and No buttons. Only No leaves the page, going back if
                         ' history allows and home otherwise.
-                        Dim lsction As Boolean = MsgBox("Warning! This site is in Black List! Continue?", 4, "In2Net 3.8") = MsgBoxResult.No
-                        If lsction Then
+                        If MsgBox("Warning! This site is in Black List! Continue?", MsgBoxStyle.YesNo, "In2Net 3.8") = MsgBoxResult.No Then
                             If WebBrowser1.CanGoBack Then
                                 WebBrowser1.GoBack()
                             Else
@@ -138,12 +136,10 @@ Partial Public Class frmPrivateBrowser
                 ' instead of a request.
                 If Form7.ComboBox1.Text.Contains("jimdo.com") = False Then
                     If (Address.HostNameType = UriHostNameType.Dns) Then
-                        Dim ImgUrl As String = "http://" & Address.Host & "/favicon.ico"
-
                         ' A synchronous request on the UI thread. Any failure, such as a 404 or a
                         ' stream that is not an image, ends in the Catch, which shows the built-in
                         ' icon.
-                        AppManager.LoadWebImageToPictureBox(Form7.PictureBox1, ImgUrl)
+                        AppManager.LoadWebImageToPictureBox(Form7.PictureBox1, "http://" & Address.Host & "/favicon.ico")
                     End If
                 Else
                     Form7.PictureBox1.Image = My.Resources._21
@@ -306,25 +302,24 @@ Partial Public Class frmPrivateBrowser
     End Sub
 #Region "Image Menu"
     Private Sub SaveImageAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveImageAsToolStripMenuItem.Click
-        Dim imagew As New PictureBox
+        Dim pic As New PictureBox
         Dim save As New SaveFileDialog
         Try
-            Dim myPictures As String = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
-            save.InitialDirectory = myPictures.ToString
-            Dim subs2 As String() = Split(oElement.GetAttribute("src"), "/")
+            save.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
+            Dim srcParts As String() = Split(oElement.GetAttribute("src"), "/")
             save.Title = "Save web image"
-            save.FileName = (subs2(UBound(subs2))).ToString
+            save.FileName = srcParts(UBound(srcParts))
 
             ' The image is downloaded only after the user confirms, and it is always written in
             ' GIF format whatever extension the name has.
             If save.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso save.FileName <> String.Empty Then
-                AppPrivateManager.LoadWebImageToPictureBox(imagew, oElement.GetAttribute("src"))
-                imagew.Image.Save(save.FileName, Imaging.ImageFormat.Gif)
+                AppPrivateManager.LoadWebImageToPictureBox(pic, oElement.GetAttribute("src"))
+                pic.Image.Save(save.FileName, Imaging.ImageFormat.Gif)
             End If
         Finally
             ' Runs even when loading or saving throws, so the temporary PictureBox and the dialog
             ' are always released.
-            imagew.Dispose()
+            pic.Dispose()
             save.Dispose()
         End Try
     End Sub
