@@ -84,8 +84,8 @@ Partial Public Class Form1
     End Sub
 #Region "DWM: Aero (Glass) and BorderLess Forms for Windows 7"
     ''' <summary>
-    ''' This extends the window frame into the client area by the given margins. The returned
-    ''' HRESULT is kept in Res in Load.
+    ''' This extends the window frame into the client area by the given margins. Load does not
+    ''' read the returned HRESULT.
     ''' </summary>
     Declare Function DwmExtendFrameIntoClientArea Lib "dwmapi.dll" (ByVal hWnd As IntPtr, ByRef pMarinset As MARGINS) As Integer
     ''' <summary>
@@ -112,21 +112,18 @@ Partial Public Class Form1
         ' The glass frame is extended only when the aero setting is False. Otherwise the ribbon is
         ' painted WhiteSmoke instead.
         If My.Settings.aero = False Then
-            Dim IntPtr As IntPtr
-            Dim MArgin As New MARGINS()
-            Dim Res As Integer
+            Dim margins As New MARGINS()
 
             ' Set Borders in which you will catch the resize
-            MArgin.cxLeftWidth = 2
-            MArgin.cxRightWidth = 2
+            margins.cxLeftWidth = 2
+            margins.cxRightWidth = 2
             ' The 28-pixel top margin extends the glass down over the tab strip area, while the
             ' other edges get 2 pixels.
-            MArgin.cyTopHeight = 28
-            MArgin.cyBottomHeight = 2
+            margins.cyTopHeight = 28
+            margins.cyBottomHeight = 2
 
             ' Set the Glass Pane
-            IntPtr = Me.Handle()
-            Res = DwmExtendFrameIntoClientArea(IntPtr, MArgin)
+            DwmExtendFrameIntoClientArea(Me.Handle, margins)
 
         Else
             QRibbon1.BackColor = Color.WhiteSmoke
@@ -243,7 +240,7 @@ Partial Public Class Form1
     Private Sub tsMnuManualAdd_Click_1(sender As Object, e As EventArgs) Handles tsMnuManualAdd.Click
         ' Retrieve the user inputed string using the InputBox function
 
-        Dim userPageName As [String] = InputBox("What is the URL of the Website to add?", "  Add URL", "http://www.")
+        Dim userPageName As String = InputBox("What is the URL of the Website to add?", "  Add URL", "http://www.")
 
         ' Validate the user specified string
         If userPageName <> Nothing Then
@@ -267,10 +264,6 @@ Partial Public Class Form1
     ''' event, in addition to their own Click handlers.
     ''' </summary>
     Private Sub ts_ItemClicked_1(sender As Object, e As ToolStripItemClickedEventArgs) Handles ts.ItemClicked
-        Dim test1 As ToolStripItem
-        test1 = e.ClickedItem
-        Dim str As String
-        str = e.ClickedItem.Name
         CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).Navigate(e.ClickedItem.Text, inNewWindow)
     End Sub
 

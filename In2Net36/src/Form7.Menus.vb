@@ -102,16 +102,16 @@ Partial Public Class Form7
     Private Sub AddCostumURLToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddCostumURLToolStripMenuItem.Click
         ' The default text is offered pre-filled. If the user clicks OK without editing it, that
         ' partial address is saved as typed.
-        Dim asd As String = InputBox("What is the URL of the Website to add?", "  Add URL", "http://www.")
+        Dim url As String = InputBox("What is the URL of the Website to add?", "  Add URL", "http://www.")
 
         ' InputBox returns an empty string on Cancel. In VB an empty string equals Nothing, so
         ' both Cancel and an empty entry skip the add.
-        If asd <> Nothing Then
+        If url <> Nothing Then
             ' Unlike the page-bookmark commands, a typed URL goes to the settings list, the
             ' drop-down and the bar.
-            My.Settings.Bookmarks_Menu.Add(asd)
-            tsBtnBookmarks.DropDownItems.Add(asd)
-            ts.Items.Add(asd)
+            My.Settings.Bookmarks_Menu.Add(url)
+            tsBtnBookmarks.DropDownItems.Add(url)
+            ts.Items.Add(url)
         End If
 
     End Sub
@@ -317,7 +317,7 @@ Partial Public Class Form7
             margins.cyBottomHeight = 2
             ' The returned status is kept in a local that nothing reads, so a DWM failure leaves
             ' the normal frame silently.
-            Dim result As Integer = DwmExtendFrameIntoClientArea(Me.Handle, margins)
+            DwmExtendFrameIntoClientArea(Me.Handle, margins)
         Else
             Panel1.BackColor = Color.WhiteSmoke
             Label2.ForeColor = Color.Black
@@ -350,10 +350,9 @@ Partial Public Class Form7
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ScriptErrorsSuppressed = True
 
         If loadFavoritesOnLoad = True Then
-            Dim starting As Integer = My.Settings.Bookmarks_Menu.Count
             ' The count is read once before the loop. Each item is added both as a drop-down entry
             ' and as a bar button, so the two lists start identical.
-            For i As Integer = 0 To starting - 1
+            For i As Integer = 0 To My.Settings.Bookmarks_Menu.Count - 1
                 Me.tsBtnBookmarks.DropDownItems.Add(My.Settings.Bookmarks_Menu.Item(i))
                 Me.ts.Items.Add(My.Settings.Bookmarks_Menu.Item(i))
             Next
@@ -415,12 +414,10 @@ Partial Public Class Form7
                     ' leave the previous icon in place.
                     If u.HostNameType = UriHostNameType.Dns Then
 
-                        Dim FaviconUriInString As String = "http://" & u.Host & "/favicon.ico"
-
                         ' The download is synchronous on the UI thread, so a slow site stalls the
                         ' tab switch until it responds. A response that is not a decodable image
                         ' throws, and the inner Catch substitutes the bundled image.
-                        AppManager.LoadWebImageToPictureBox(PictureBox1, FaviconUriInString)
+                        AppManager.LoadWebImageToPictureBox(PictureBox1, "http://" & u.Host & "/favicon.ico")
 
                     End If
 

@@ -84,9 +84,8 @@ Partial Public Class Form7
         If TabControl1.TabPages.Count = 1 Then Exit Sub
         TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex)
         ' After a removal the last tab is selected, not the neighbour. For example, closing index
-        ' 1 of three tabs leaves two, so Mysel is 1.
-        Dim Mysel As Integer = TabControl1.TabPages.Count - 1
-        TabControl1.SelectTab(Mysel)
+        ' 1 of three tabs leaves two, so index 1 is selected.
+        TabControl1.SelectTab(TabControl1.TabPages.Count - 1)
         ' Decrementing int keeps it equal to the page count for the next add.
         int = int - 1
     End Sub
@@ -135,7 +134,7 @@ Partial Public Class Form7
     End Sub
 
     Private Sub tsMnuManualAdd_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMnuManualAdd.Click
-        Dim weburl As String = InputBox("What is the URL of the Website to add?", "  Add URL", "http://" & "www." & "", -1, -1)
+        Dim weburl As String = InputBox("What is the URL of the Website to add?", "  Add URL", "http://www.", -1, -1)
         ' InputBox returns an empty string on Cancel, which this check skips. Any other text is
         ' added unvalidated to the same three places as the current-page bookmark.
         If weburl <> vbNullString Then
@@ -151,8 +150,6 @@ Partial Public Class Form7
     End Sub
 
     Private Sub ts_ItemClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ts.ItemClicked
-        Dim menu As ToolStripItem = e.ClickedItem
-        Dim item As String = e.ClickedItem.Name
         ' The clicked item's text is used as the address, which works because bookmark items are
         ' created with their URL as their text.
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(e.ClickedItem.Text, inNewWindow)
@@ -223,8 +220,7 @@ Partial Public Class Form7
     Private Sub ReToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReToolStripMenuItem.Click
         If TabControl1.TabPages.Count = 1 Then Exit Sub
         TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex)
-        Dim Mysel As Integer = TabControl1.TabPages.Count - 1
-        TabControl1.SelectTab(Mysel)
+        TabControl1.SelectTab(TabControl1.TabPages.Count - 1)
         int = int - 1
     End Sub
 
