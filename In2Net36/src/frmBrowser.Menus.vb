@@ -53,7 +53,6 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
 
     Private Sub SaveImageAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveImageAsToolStripMenuItem.Click
 
-        Dim DWN As New FrmDownload
         ' The download flow uses the default FrmDownload instance throughout. It fills the
         ' address, starts the download and shows the form, then suggests a file name and records
         ' the chosen path.
@@ -673,9 +672,6 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
     Private Sub wb_EncryptionLevelChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles wb.EncryptionLevelChanged
         ' Any encryption-level change shows the open-lock image whatever the new level is;
         ' wb_DocumentCompleted also sets this image, by the address scheme.
-        PictureBox2.Image = My.Resources.LockOpen.ToBitmap()
-        PictureBox2.Image = My.Resources.LockOpen.ToBitmap()
-        PictureBox2.Image = My.Resources.LockOpen.ToBitmap()
         PictureBox2.Image = My.Resources.LockOpen.ToBitmap()
 
     End Sub
