@@ -148,14 +148,12 @@ Partial Public Class Form11
         Me.Label8.Visible = False
         Me.Label6.Text = My.Settings.brws3
         If My.Settings.aero = False Then
-            Dim notaero = New MARGINS
-            notaero.cxLeftWidth = 2
-            notaero.cxRightWidth = 2
-            notaero.cyTopHeight = 23
-            notaero.cyBottomHeight = 2
-            Dim rocoto As IntPtr
-            rocoto = Me.Handle
-            Dim results = DwmExtendFrameIntoClientArea(rocoto, notaero)
+            Dim margins = New MARGINS
+            margins.cxLeftWidth = 2
+            margins.cxRightWidth = 2
+            margins.cyTopHeight = 23
+            margins.cyBottomHeight = 2
+            DwmExtendFrameIntoClientArea(Me.Handle, margins)
         Else
             Me.BackgroundImage = My.Resources.backgound1
         End If
@@ -190,7 +188,7 @@ Partial Public Class Form11
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         Me.Button3.Enabled = True
     End Sub
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
+    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         Me.ButtonX1.Enabled = False
         Me.Label6.Text = "In2net is your default browser."
         Label6.ForeColor = Color.Green
@@ -201,7 +199,7 @@ Partial Public Class Form11
         Me.Button3.Enabled = True
         My.Settings.brws3 = "In2net is your default browser."
     End Sub
-    Private Sub Button9_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
+    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
         Me.ButtonX1.Enabled = True
         Me.Label6.Text = "In2net isn't your default browser."
         Label6.ForeColor = Color.Red

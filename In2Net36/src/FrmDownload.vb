@@ -52,7 +52,7 @@ Public Class FrmDownload
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmDownload_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         btn_cancel.Enabled = False
     End Sub
 
@@ -69,7 +69,7 @@ Public Class FrmDownload
                 request = DirectCast(HttpWebRequest.Create(txtfilename.Text), HttpWebRequest)
                 response = DirectCast(request.GetResponse(), HttpWebResponse)
             Catch ex As Exception
-                MessageBox.Show("An error occurred while downloading file. Possibe causes:" & Chr(13) & Chr(10) & "1) File doesn't exist" & Chr(13) & Chr(10) & "2) Remote server error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("An error occurred while downloading file. Possibe causes:" & vbCrLf & "1) File doesn't exist" & vbCrLf & "2) Remote server error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim ds As New DownloadCompleteSafe(AddressOf DownloadComplete)
                 Me.Invoke(ds, True)
                 Exit Sub
@@ -87,24 +87,24 @@ Public Class FrmDownload
             Dim speed As Double = -1
             Dim blocks As Integer = 0
             Dim total As Long = 0
-            Dim aumento As Short
-            Dim dim2 As Integer
-            Dim buffer2() As Byte
+            Dim percent As Short
+            Dim count As Integer
+            Dim buffer() As Byte
             Do
                 If BackgroundWorker1.CancellationPending Then
                     Exit Do
                 End If
                 st.Start()
-                buffer2 = New Byte(4095) {}
-                dim2 = response.GetResponseStream().Read(buffer2, 0, 4096)
-                total += dim2
-                If len > 0 Then aumento = (total / len) * 100
+                buffer = New Byte(4095) {}
+                count = response.GetResponseStream().Read(buffer, 0, 4096)
+                total += count
+                If len > 0 Then percent = (total / len) * 100
 
-                Me.Invoke(cst, len, total, aumento, speed)
+                Me.Invoke(cst, len, total, percent, speed)
 
-                If dim2 = 0 Then Exit Do
+                If count = 0 Then Exit Do
 
-                fileStream.Write(buffer2, 0, dim2)
+                fileStream.Write(buffer, 0, count)
 
                 st.Stop()
                 blocks += 1

@@ -116,7 +116,7 @@ Public Class frmDLMain
         End If
     End Sub
 
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDLMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Form1.WindowState = FormWindowState.Minimized
         If My.Settings.aero = False Then
             Dim pMargin As New MARGINS()
@@ -125,8 +125,7 @@ Public Class frmDLMain
             pMargin.cyTopHeight = 1000
             pMargin.cyBottomHeight = 1000
 
-            Dim pos As IntPtr = Me.Handle
-            DwmExtendFrameIntoClientArea(pos, pMargin)
+            DwmExtendFrameIntoClientArea(Me.Handle, pMargin)
         Else
             Me.BackgroundImage = My.Resources.backgound1
         End If
@@ -170,13 +169,12 @@ Public Class frmDLMain
         txtDownloadTo.Text = dlgFolderBrowse.SelectedPath
     End Sub
 
-    Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub KryptonButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDownload.Click
+    Private Sub cmdDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDownload.Click
         Timer2.Start()
-        cmdDownload.Enabled = False
         cmdDownload.Enabled = False
         cmdClose.Enabled = True
 

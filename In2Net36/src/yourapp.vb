@@ -21,8 +21,7 @@ Partial Public Class yourapp
             ' The 27-pixel bottom margin reaches past the 25-pixel strip below the docked Panel1,
             ' where the checkbox sits.
             frameMargins.cyBottomHeight = 27
-            Dim hWnd As IntPtr = Me.Handle
-            Dim result As Integer = DwmExtendFrameIntoClientArea(hWnd, frameMargins)
+            DwmExtendFrameIntoClientArea(Me.Handle, frameMargins)
         Else
             Me.BackgroundImage = My.Resources.backgound1
         End If
