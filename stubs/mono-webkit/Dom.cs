@@ -210,7 +210,7 @@ namespace Mono.WebKit
             }
         }
 
-        public IElement AppendChild(IElement child) { base.AppendChild((INode)child); return child; }
+        public IElement AppendChild(IElement child) { base.AppendChild(child); return child; }
 
         public bool Disabled
         {
@@ -377,13 +377,13 @@ namespace Mono.WebKit
         public IAttribute CreateAttribute(string name) => new Attr(name, null);
 
         // The document's own attributes (e.g. dir, set by HtmlDocument.RightToLeft) live on <html>.
-        public override IAttributeCollection Attributes => ((DomNode)Wrap(Root)).Attributes;
+        public override IAttributeCollection Attributes => Wrap(Root).Attributes;
 
         public override INode AppendChild(INode child) =>
-            child is Attr ? ((DomNode)Wrap(Root)).AppendChild(child) : base.AppendChild(child);
+            child is Attr ? Wrap(Root).AppendChild(child) : base.AppendChild(child);
 
         public override INode RemoveChild(INode child) =>
-            child is Attr ? ((DomNode)Wrap(Root)).RemoveChild(child) : base.RemoveChild(child);
+            child is Attr ? Wrap(Root).RemoveChild(child) : base.RemoveChild(child);
 
         public override INode Parent => null;
         public override IDocument Owner => null;
