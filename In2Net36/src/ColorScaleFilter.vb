@@ -152,9 +152,9 @@ Public Class ColorScaleFilter
         nByteCount = image_data_rgb_8.Stride * image_rgb_8.Height
         ReDim color_byte(nByteCount - 1)
 
-        whiteRed = CDbl(_red) / 100
-        whiteGreen = CDbl(_green) / 100
-        whiteBlue = CDbl(_blue) / 100
+        whiteRed = _red / 100
+        whiteGreen = _green / 100
+        whiteBlue = _blue / 100
 
         ReDim white_red(255), white_green(255), white_blue(255)
 

@@ -136,9 +136,9 @@ Public Class GrayScaleFilter
 
 
         ' The percentages become fractions once, outside the pixel loop.
-        factorRed = CDbl(_factorRed) / 100                  'preterm feci calculum ut cito procedat programma nostrum
-        factorGreen = CDbl(_factorGreen) / 100
-        factorBlue = CDbl(_factorBlue) / 100
+        factorRed = _factorRed / 100                  'preterm feci calculum ut cito procedat programma nostrum
+        factorGreen = _factorGreen / 100
+        factorBlue = _factorBlue / 100
         Marshal.Copy(scan0, color_values, 0, nByteCount)
 
         For row As Integer = 0 To image_rgb_8.Height - 1
