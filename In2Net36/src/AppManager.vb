@@ -20,7 +20,7 @@ Public Class AppManager
         Browser.wb.Name = ("In2Net 4")
         Browser.wb.Dock = DockStyle.Fill
         t.Controls.Add(Browser.wb)
-        Form1.int += 1
+        Form1.tabCount += 1
         t.Controls.Add(Browser.Panel1)
 
         Browser.wb.ScriptErrorsSuppressed = True

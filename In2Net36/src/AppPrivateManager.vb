@@ -15,10 +15,10 @@ Public Class AppPrivateManager
     ''' </summary>
     Public Shared Sub AddTab(ByVal Browser As frmBrowser, ByVal url As String)
         MainForm.TabControl1.TabPages.Add("New Page")
-        MainForm.TabControl1.SelectTab(MainForm.int)
+        MainForm.TabControl1.SelectTab(MainForm.tabCount)
         Browser.wb.Dock = DockStyle.Fill
         MainForm.TabControl1.SelectedTab.Controls.Add(Browser.wb)
-        MainForm.int = MainForm.int + 1
+        MainForm.tabCount = MainForm.tabCount + 1
         Browser.wb.ScriptErrorsSuppressed = True
         Browser.wb.Navigate(url)
     End Sub

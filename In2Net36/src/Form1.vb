@@ -23,7 +23,7 @@ Partial Public Class Form1
     ''' close-all). Close-all resets it to 0 before adding its single replacement tab, so it ends at
     ''' 1 there.
     ''' </summary>
-    Public [int] As Integer = 0
+    Public tabCount As Integer = 0
     Public NumFeeds As Integer = 0
 
     Public WithEvents oDoc As HtmlDocument
@@ -163,7 +163,7 @@ Partial Public Class Form1
 
         FormNewBrowser.wb.Dock = DockStyle.Fill
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.wb)
-        [int] += 1
+        tabCount += 1
 
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
@@ -334,7 +334,7 @@ Partial Public Class Form1
         FormNewBrowser.wb.Dock = DockStyle.Fill
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.wb)
-        [int] += 1
+        tabCount += 1
 
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
@@ -363,7 +363,7 @@ Partial Public Class Form1
         FormNewBrowser.wb.Dock = DockStyle.Fill
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.wb)
-        [int] += 1
+        tabCount += 1
 
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
@@ -399,7 +399,7 @@ Partial Public Class Form1
                     page.Dispose()
                 Next
                 QRibbon1.Controls.Clear()
-                [int] = 0
+                tabCount = 0
                 Dim FormNewBrowser As frmBrowser = New frmBrowser()
 
                 Dim ts As New QTabPage()
@@ -412,7 +412,7 @@ Partial Public Class Form1
 
                 FormNewBrowser.wb.Dock = DockStyle.Fill
                 QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.wb)
-                [int] += 1
+                tabCount += 1
 
 
                 QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)
@@ -452,7 +452,7 @@ Partial Public Class Form1
         ' the private-browsing state.
         FormNewBrowser.in2private = True
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.wb)
-        [int] += 1
+        tabCount += 1
 
 
         QRibbon1.ActiveTabPage.Controls.Add(FormNewBrowser.Panel1)

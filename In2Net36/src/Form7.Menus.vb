@@ -301,7 +301,7 @@ Partial Public Class Form7
 
     End Sub
     ''' <summary>
-    ''' Sets up the window, not the constructor. Each call also adds another tab and advances [int].
+    ''' Sets up the window, not the constructor. Each call also adds another tab and advances tabCount.
     ''' </summary>
     Public Sub opened()
 
@@ -337,13 +337,13 @@ Partial Public Class Form7
         ' the new tab page makes it Controls(0), which every command in this form relies on.
         Dim tb As New frmPrivateBrowser()
         Me.TabControl1.TabPages.Add("New Page")
-        ' For example, on the first call [int] is 0. The page is added at index 0, selected, then
-        ' [int] becomes 1, ready for the next page.
-        Me.TabControl1.SelectTab([int])
+        ' For example, on the first call tabCount is 0. The page is added at index 0, selected, then
+        ' tabCount becomes 1, ready for the next page.
+        Me.TabControl1.SelectTab(tabCount)
         tb.Name = "In2Net 3.8"
         tb.Dock = DockStyle.Fill
         Me.TabControl1.SelectedTab.Controls.Add(tb.WebBrowser1)
-        [int] = [int] + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.google.com/")
         ' Script-error suppression is set right after Navigate starts, so it applies to this tab's
         ' browser for its later page loads.

@@ -62,16 +62,16 @@ Partial Public Class Form7
     Private Sub ToolStripDropDownButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripDropDownButton4.Click
         Dim f2 As New frmPrivateBrowser
         TabControl1.TabPages.Add("New Page")
-        ' Selecting by int picks the new page only while int equals the page count before the add.
-        ' For example, with two pages int is 2, and the new page has index 2.
-        TabControl1.SelectTab(int)
+        ' Selecting by tabCount picks the new page only while tabCount equals the page count before the add.
+        ' For example, with two pages tabCount is 2, and the new page has index 2.
+        TabControl1.SelectTab(tabCount)
         f2.Name = "In2Net 3.8"
         f2.Dock = DockStyle.Fill
         ' Because this WebBrowser is the page's first control, it is the Controls(0) that every
         ' other handler casts.
         TabControl1.SelectedTab.Controls.Add(f2.WebBrowser1)
-        ' Keeps int one ahead of the last page index, ready for the next add.
-        int = int + 1
+        ' Keeps tabCount one ahead of the last page index, ready for the next add.
+        tabCount = tabCount + 1
         ' A blank page gives the tab a loaded document, and script error dialogs are turned off
         ' for the tab.
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("about:blank")
@@ -86,8 +86,8 @@ Partial Public Class Form7
         ' After a removal the last tab is selected, not the neighbour. For example, closing index
         ' 1 of three tabs leaves two, so index 1 is selected.
         TabControl1.SelectTab(TabControl1.TabPages.Count - 1)
-        ' Decrementing int keeps it equal to the page count for the next add.
-        int = int - 1
+        ' Decrementing tabCount keeps it equal to the page count for the next add.
+        tabCount = tabCount - 1
     End Sub
 
     Private Sub timeOut(ByVal milli As Integer) 'Define timeOut Def for dynamic time delay.
@@ -200,28 +200,28 @@ Partial Public Class Form7
 
     ''' <summary>
     ''' Matches ToolStripDropDownButton4_Click step for step, so any change to tab creation must be
-    ''' made in both places to keep int consistent.
+    ''' made in both places to keep tabCount consistent.
     ''' </summary>
     Private Sub AddTabToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTabToolStripMenuItem.Click
         Dim f2 As New frmPrivateBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
         f2.Name = "In2Net 3.8"
         f2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(f2.WebBrowser1)
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("about:blank")
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ScriptErrorsSuppressed = True
     End Sub
 
     ''' <summary>
-    ''' Matches ToolStripDropDownButton5_Click. Both must change together, since each adjusts int.
+    ''' Matches ToolStripDropDownButton5_Click. Both must change together, since each adjusts tabCount.
     ''' </summary>
     Private Sub ReToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReToolStripMenuItem.Click
         If TabControl1.TabPages.Count = 1 Then Exit Sub
         TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex)
         TabControl1.SelectTab(TabControl1.TabPages.Count - 1)
-        int = int - 1
+        tabCount = tabCount - 1
     End Sub
 
 End Class

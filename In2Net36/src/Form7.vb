@@ -128,7 +128,7 @@ Partial Public Class Form7
     ''' A Public instance field starting at 0. Any code holding a reference to this form can change
     ''' it, so its value cannot be assumed unchanged between this class's own calls.
     ''' </summary>
-    Public int As Integer = 0
+    Public tabCount As Integer = 0
 #End Region
 
 End Class

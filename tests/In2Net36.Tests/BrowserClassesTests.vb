@@ -106,7 +106,7 @@ Public Class BrowserClassesTests
                        owner.OpenInNewTabToolStripMenuItem.PerformClick()
                        Assert.Equal(count + 1, window.TabControl1.TabPages.Count)
                        Assert.Equal(count, window.TabControl1.SelectedIndex)
-                       Assert.Equal(count + 1, window.int)
+                       Assert.Equal(count + 1, window.tabCount)
                        Dim newTab = CType(window.TabControl1.SelectedTab.Controls(0), WebBrowser)
                        Assert.True(UI.WaitFor(Function() newTab.Url IsNot Nothing AndAlso newTab.Url.AbsoluteUri = target))
                        ' The tab's frmBrowser asks its warning on every page: closed with the window.

@@ -91,7 +91,7 @@ Public Class MainWindowTests
                        main.NewTabToolStripMenuItem.PerformClick()
                        listsHistory()
                        Assert.Equal(3, main.QRibbon1.Controls.Count)
-                       Assert.Equal(3, main.int)
+                       Assert.Equal(3, main.tabCount)
                        Dim newTab = main.QRibbon1.ActiveTabPage
                        main.CloseTabToolStripMenuItem.PerformClick()
                        Assert.Equal(2, main.QRibbon1.Controls.Count)
@@ -103,7 +103,7 @@ Public Class MainWindowTests
                        UI.Answer(DialogResult.Yes)
                        main.CloseAllTabToolStripMenuItem.PerformClick()
                        Assert.Equal(1, main.QRibbon1.Controls.Count)
-                       Assert.Equal(1, main.int)
+                       Assert.Equal(1, main.tabCount)
                        listsHistory()
                        Assert.True(UI.WaitFor(Function() Address(main) = "http://www.google.com/"), "close all leaves one Google tab")
 
