@@ -55,7 +55,7 @@ Public Class OptionsTests
                    With MySettings.Default
                        Assert.Equal("http://first.test/", .load)
                        Assert.Equal("http://home2.test/", .Options2text2)
-                       Assert.Equal(CheckState.Checked, CType(.Check, CheckState))
+                       Assert.Equal(CheckState.Checked, .Check)
                        Assert.True(.autosave)
                        Assert.False(.tabsave)
                        Assert.True(.user1enable)
