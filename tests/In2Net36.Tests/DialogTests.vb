@@ -194,10 +194,10 @@ Public Class DialogTests
     Public Sub ElementProperties_ListTagAttributesAndTextOfTheElement()
         Run(Sub()
                    Using web As New WebServer()
-                       Dim b = ListEditorTests.OpenTab(web.Add("/props.html", "<html><body id=""page"" title=""The page"">Some text</body></html>"))
+                       Dim tab = ListEditorTests.OpenTab(web.Add("/props.html", "<html><body id=""page"" title=""The page"">Some text</body></html>"))
                        ' The element under the mouse, which the tab keeps in oElement (the body, as the
                        ' stand-in engine paints nothing).
-                       b.ElementProprToolStripMenuItem.PerformClick()
+                       tab.ElementProprToolStripMenuItem.PerformClick()
                        Dim props = Application.OpenForms.OfType(Of frmProperties)().Single()
                        Try
                            Assert.Equal("BODY", props.TagName.Text)
@@ -216,13 +216,13 @@ Public Class DialogTests
         Run(Sub()
                    Using web As New WebServer()
                        Dim url = web.Add("/secure.html", "<html><body>secure</body></html>")
-                       Dim b = ListEditorTests.OpenTab(url)
+                       Dim tab = ListEditorTests.OpenTab(url)
                        Dim address As String = Nothing
                        UI.OnDialog(Of frmSecInfo)(Sub(f)
                                                    address = f.Address.Text
                                                    f.OK.PerformClick()
                                                End Sub)
-                       Within(10000, Sub() b.SecurityInfoToolStripMenuItem.PerformClick())
+                       Within(10000, Sub() tab.SecurityInfoToolStripMenuItem.PerformClick())
                        Assert.Equal(url, address)
                    End Using
                End Sub)
@@ -232,8 +232,8 @@ Public Class DialogTests
     Public Sub PageSource_ShowsTheSourceOfThePage()
         Run(Sub()
                    Using web As New WebServer()
-                       Dim b = ListEditorTests.OpenTab(web.Add("/source.html", "<html><body><p>source-marker</p></body></html>"))
-                       b.PageSourceToolStripMenuItem.PerformClick()
+                       Dim tab = ListEditorTests.OpenTab(web.Add("/source.html", "<html><body><p>source-marker</p></body></html>"))
+                       tab.PageSourceToolStripMenuItem.PerformClick()
                        Dim source = MyProject.Forms.Form2
                        Try
                            Assert.True(source.Visible)
