@@ -163,15 +163,15 @@ Public Class BrowserClassesTests
 
     ''' <summary>A square 32-bit .ico file of the given size.</summary>
     Private Shared Function IcoBytes(size As Integer) As Byte()
-        Dim mask = ((size + 31) \ 32) * 4 * size
-        Dim image = 40 + size * size * 4 + mask
+        Dim maskBytes = ((size + 31) \ 32) * 4 * size
+        Dim imageBytes = 40 + size * size * 4 + maskBytes
         Using stream As New MemoryStream(), w As New BinaryWriter(stream)
             w.Write(0S) : w.Write(1S) : w.Write(1S)
             w.Write(CByte(size)) : w.Write(CByte(size)) : w.Write(CByte(0)) : w.Write(CByte(0))
-            w.Write(1S) : w.Write(32S) : w.Write(image) : w.Write(22)
+            w.Write(1S) : w.Write(32S) : w.Write(imageBytes) : w.Write(22)
             w.Write(40) : w.Write(size) : w.Write(size * 2) : w.Write(1S) : w.Write(32S)
-            w.Write(0) : w.Write(image - 40) : w.Write(0) : w.Write(0) : w.Write(0) : w.Write(0)
-            w.Write(Enumerable.Repeat(CByte(&H80), size * size * 4 + mask).ToArray())
+            w.Write(0) : w.Write(imageBytes - 40) : w.Write(0) : w.Write(0) : w.Write(0) : w.Write(0)
+            w.Write(Enumerable.Repeat(CByte(&H80), size * size * 4 + maskBytes).ToArray())
             w.Flush()
             Return stream.ToArray()
         End Using
