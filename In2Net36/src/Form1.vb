@@ -199,7 +199,7 @@ Partial Public Class Form1
     ''' The active tab's absolute URL is persisted and shown in both places. A URL that is already
     ''' bookmarked is added again.
     ''' </summary>
-    Private Sub tsMnuAddFavorites_Click(sender As Object, e As EventArgs) Handles tsMnuAddBookmarks.Click
+    Private Sub tsMnuAddBookmarks_Click(sender As Object, e As EventArgs) Handles tsMnuAddBookmarks.Click
         My.Settings.Bookmarks_Menu.Add(CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).Url.AbsoluteUri)
         tsBtnBookmarks.DropDownItems.Add(CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).Url.AbsoluteUri)
         ts.Items.Add(CType(QRibbon1.ActiveTabPage.Controls.Item(0), WebBrowser).Url.AbsoluteUri)

@@ -102,7 +102,7 @@ Partial Public Class Form7
         Loop Until Now > endt 'Do Loop until end statement.
     End Sub
 
-    Private Sub tsMnuAddFavorites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMnuAddBookmarks.Click
+    Private Sub tsMnuAddBookmarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMnuAddBookmarks.Click
         ' Stores the current page's absolute URL in three places at once: the saved settings list,
         ' the bookmarks drop-down and the ts bar. This needs the tab to have a loaded Url.
         My.Settings.Bookmarks_Menu.Add(CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Url.AbsoluteUri)
