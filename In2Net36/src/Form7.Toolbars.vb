@@ -60,16 +60,16 @@ Partial Public Class Form7
     ''' onto the page.
     ''' </summary>
     Private Sub ToolStripDropDownButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripDropDownButton4.Click
-        Dim f2 As New frmPrivateBrowser
+        Dim tb As New frmPrivateBrowser
         TabControl1.TabPages.Add("New Page")
         ' Selecting by tabCount picks the new page only while tabCount equals the page count before the add.
         ' For example, with two pages tabCount is 2, and the new page has index 2.
         TabControl1.SelectTab(tabCount)
-        f2.Name = "In2Net 3.8"
-        f2.Dock = DockStyle.Fill
+        tb.Name = "In2Net 3.8"
+        tb.Dock = DockStyle.Fill
         ' Because this WebBrowser is the page's first control, it is the Controls(0) that every
         ' other handler casts.
-        TabControl1.SelectedTab.Controls.Add(f2.WebBrowser1)
+        TabControl1.SelectedTab.Controls.Add(tb.WebBrowser1)
         ' Keeps tabCount one ahead of the last page index, ready for the next add.
         tabCount = tabCount + 1
         ' A blank page gives the tab a loaded document, and script error dialogs are turned off
@@ -203,12 +203,12 @@ Partial Public Class Form7
     ''' made in both places to keep tabCount consistent.
     ''' </summary>
     Private Sub AddTabToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTabToolStripMenuItem.Click
-        Dim f2 As New frmPrivateBrowser
+        Dim tb As New frmPrivateBrowser
         TabControl1.TabPages.Add("New Page")
         TabControl1.SelectTab(tabCount)
-        f2.Name = "In2Net 3.8"
-        f2.Dock = DockStyle.Fill
-        TabControl1.SelectedTab.Controls.Add(f2.WebBrowser1)
+        tb.Name = "In2Net 3.8"
+        tb.Dock = DockStyle.Fill
+        TabControl1.SelectedTab.Controls.Add(tb.WebBrowser1)
         tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("about:blank")
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ScriptErrorsSuppressed = True
