@@ -80,10 +80,10 @@ Private Sub SaveAllImagesToolStripMenuItem_Click(ByVal sender As System.Object, 
     Private Sub CopyImageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyImageToolStripMenuItem.Click
         ' The temporary PictureBox only carries the fetched image to the clipboard and is disposed
         ' right after the copy.
-        Dim PictureBox As New PictureBox
-        AppManager.LoadWebImageToPictureBox(PictureBox, oElement.GetAttribute("src"))
-        Clipboard.SetImage(PictureBox.Image)
-        PictureBox.Dispose()
+        Dim pic As New PictureBox
+        AppManager.LoadWebImageToPictureBox(pic, oElement.GetAttribute("src"))
+        Clipboard.SetImage(pic.Image)
+        pic.Dispose()
     End Sub
 
     Private Sub ImageProprietesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImageProprietesToolStripMenuItem.Click
