@@ -301,7 +301,8 @@ Partial Public Class Form7
 
     End Sub
     ''' <summary>
-    ''' Sets up the window, not the constructor. Each call also adds another tab and advances tabCount.
+    ''' Sets up the window, not the constructor. Each call also adds another tab and advances
+    ''' tabCount.
     ''' </summary>
     Public Sub opened()
 

@@ -62,8 +62,8 @@ Partial Public Class Form7
     Private Sub ToolStripDropDownButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripDropDownButton4.Click
         Dim tb As New frmPrivateBrowser
         TabControl1.TabPages.Add("New Page")
-        ' Selecting by tabCount picks the new page only while tabCount equals the page count before the add.
-        ' For example, with two pages tabCount is 2, and the new page has index 2.
+        ' Selecting by tabCount picks the new page only while tabCount equals the page count before
+        ' the add. For example, with two pages tabCount is 2, and the new page has index 2.
         TabControl1.SelectTab(tabCount)
         tb.Name = "In2Net 3.8"
         tb.Dock = DockStyle.Fill
@@ -215,7 +215,8 @@ Partial Public Class Form7
     End Sub
 
     ''' <summary>
-    ''' Matches ToolStripDropDownButton5_Click. Both must change together, since each adjusts tabCount.
+    ''' Matches ToolStripDropDownButton5_Click. Both must change together, since each adjusts
+    ''' tabCount.
     ''' </summary>
     Private Sub ReToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReToolStripMenuItem.Click
         If TabControl1.TabPages.Count = 1 Then Exit Sub
